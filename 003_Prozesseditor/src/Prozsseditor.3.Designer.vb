@@ -1,0 +1,56 @@
+Partial Class Prozsseditor
+    Inherits System.Windows.Forms.UserControl
+
+    Public WithEvents Unit19 As Unit
+    Public WithEvents Unit20 As Unit
+    Public WithEvents Unit21 As Unit
+    Public WithEvents Unit22 As Unit
+    Public WithEvents Unit23 As Unit
+    Public WithEvents Unit24 As Unit
+    Public WithEvents Button5 As Button
+    Public WithEvents TB_Stromplan As TextBox
+    Public WithEvents B_senden As Button
+    Public WithEvents TB_flaeche_in_dm2_vorgabe As TextBox
+    Public WithEvents TB_Fertigungsauftrag As TextBox
+    Public WithEvents DataGridView1 As DataGridView
+    Public WithEvents TB_Startzeitvorwahl As TextBox
+    Public WithEvents L_Anzahl_Schritte As Label
+    Public WithEvents B_Save As Button
+    Public WithEvents L_Dauer As Label
+    Public WithEvents L_Stromplan As Label
+    Public WithEvents L_AH_dm2 As Label
+    Public WithEvents Button3 As Button
+    Public WithEvents B_load As Button
+    Public WithEvents L_Schichtdicke As Label
+    Public WithEvents L_ende_start_jetzt As Label
+    Public WithEvents B_Prozess_anlegen_uebergeben As Button
+    Public WithEvents L_Flaeche_in_dm2 As Label
+    Public WithEvents L_Fertigungsauftrag As Label
+    Public WithEvents L_Startzeitvorwahl As Label
+    Public WithEvents GroupBox1 As GroupBox
+    Public WithEvents UserControl116 As UserControl1
+    Public WithEvents UserControl115 As UserControl1
+    Public WithEvents UserControl114 As UserControl1
+    Public WithEvents UserControl113 As UserControl1
+    Public WithEvents UserControl112 As UserControl1
+    Public WithEvents UserControl111 As UserControl1
+    Public WithEvents UserControl110 As UserControl1
+    Public WithEvents UserControl19 As UserControl1
+    Public WithEvents UserControl18 As UserControl1
+    Public WithEvents UserControl17 As UserControl1
+    Public WithEvents UserControl16 As UserControl1
+    Public WithEvents UserControl15 As UserControl1
+    Public WithEvents UserControl14 As UserControl1
+    Public WithEvents UserControl13 As UserControl1
+    Public WithEvents UserControl11 As UserControl1
+    Public WithEvents UserControl12 As UserControl1
+    Public WithEvents T_Wiederholungen As TextBox
+    Public WithEvents TB_Schutzpotenzial As TextBox
+    Public WithEvents L_Wiederholungen As Label
+    Public WithEvents L_Ruhepotenzial As Label
+    Friend WithEvents KSQ_P_TB_SCHUTZPOTENZIAL_WERT As TextBox
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents KSQ_P_TB_Vornickel_Stromdichte_nach_Abschluss As TextBox
+    Friend WithEvents KSQ_P_TB_Vornickel_Strom_soll As TextBox
+End Class

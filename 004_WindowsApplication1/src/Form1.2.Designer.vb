@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Unit_9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents Timer4 As System.Windows.Forms.Timer
+    Friend WithEvents Cc_comport17 As comport3.cc_comport
+    Friend WithEvents Cc_comport18 As comport3.cc_comport
+    Friend WithEvents Cc_comport19 As comport3.cc_comport
+    Friend WithEvents Cc_comport20 As comport3.cc_comport
+    Friend WithEvents Cc_comport21 As comport3.cc_comport
+    Friend WithEvents Cc_comport22 As comport3.cc_comport
+    Friend WithEvents Cc_comport23 As comport3.cc_comport
+    Friend WithEvents Cc_comport24 As comport3.cc_comport
+    Friend WithEvents Unit_21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Unit_24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents B_Lizenz_Link As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TB_Lizenz_link As System.Windows.Forms.TextBox
+    Friend WithEvents Timer6 As System.Windows.Forms.Timer
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Timer7 As System.Windows.Forms.Timer
+    Friend WithEvents L_Sprache As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents FlowLayoutPanel13 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents TextBox_rot As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Textbox_fertig As System.Windows.Forms.TextBox
+End Class

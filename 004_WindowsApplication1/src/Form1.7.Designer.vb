@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TB_PRE_Intervall_soll_1 As TextBox
+    Friend WithEvents TB_PRE_Intervall_soll_4 As TextBox
+    Friend WithEvents TB_PRE_Intervall_soll_3 As TextBox
+    Friend WithEvents TB_PRE_Intervall_soll_2 As TextBox
+    Friend WithEvents CB_PRE_RESET_DOSSIERTE_MENGE_2 As CheckBox
+    Friend WithEvents CB_PRE_RESET_DOSSIERTE_MENGE_4 As CheckBox
+    Friend WithEvents CB_PRE_RESET_DOSSIERTE_MENGE_3 As CheckBox
+    Friend WithEvents L_PRE_Intervall2 As Label
+    Friend WithEvents L_PRE_Intervall3 As Label
+    Friend WithEvents L_PRE_Intervall1 As Label
+    Friend WithEvents CB_PRE_RESET_DOSSIERTE_MENGE_1 As CheckBox
+    Friend WithEvents L_PRE_Intervall4 As Label
+    Friend WithEvents TB_PRE_Menge_soll_4 As TextBox
+    Friend WithEvents TB_PRE_Menge_soll_3 As TextBox
+    Friend WithEvents TB_PRE_Menge_soll_2 As TextBox
+    Friend WithEvents L_PRE_Menge_soll2 As Label
+    Friend WithEvents L_PRE_Menge_soll3 As Label
+    Friend WithEvents L_PRE_Menge_soll1 As Label
+    Friend WithEvents L_PRE_Menge_soll4 As Label
+    Friend WithEvents KSQ4010_6 As comport3.cc_comport
+    Friend WithEvents KSQ4010_5 As comport3.cc_comport
+    Friend WithEvents KSQ4010_4 As comport3.cc_comport
+    Friend WithEvents KSQ4010_3 As comport3.cc_comport
+    Friend WithEvents KSQ4010_2 As comport3.cc_comport
+    Friend WithEvents KSQ4010_1 As comport3.cc_comport
+    Friend WithEvents NUD_Speicherintervall_LOG As NumericUpDown
+    Friend WithEvents L_Speicherintervall_Einstellen As Label
+    Friend WithEvents Imort_export3 As Imort_export
+    Friend WithEvents Timer_GUI As System.Windows.Forms.Timer
+    Friend WithEvents Verbindungen_Panel As Panel
+    Friend WithEvents Verbindungen_Tabelle As TableLayoutPanel
+    Friend WithEvents Verbindungen_Panel_2 As Panel
+    Friend WithEvents Display_Verbindungen As TableLayoutPanel
+    Friend WithEvents Verbindungen_Tabelle1 As Panel
+    Friend WithEvents B_Verbindungen_anzeigen As Button
+    Friend WithEvents Display_Com_Port1 As Display_Com_Port
+    Friend WithEvents Display_Com_Port2 As Display_Com_Port
+    Friend WithEvents Display_Com_Port3 As Display_Com_Port
+    Friend WithEvents Display_Com_Port4 As Display_Com_Port
+    Friend WithEvents Imort_export1 As Imort_export
+    Friend WithEvents B_save_LOG_intervall As Button
+    Friend WithEvents Button1 As Button
+    Public WithEvents TB_Barcode1 As TextBox
+    Public WithEvents TB_Barcode2 As TextBox
+    Friend WithEvents Crypto1 As Crypto
+    Friend WithEvents CB_Firmware_Update As CheckBox
+End Class
