@@ -1292,4 +1292,13 @@ Positivprogramm:
 
     End Sub
 
+    ''' <summary>
+    ''' Meldung bei Grenzwertüberschreitung: werte = Typnummer * Prozessschritt, eingesetzt in
+    ''' text und die Satzteile messageboxtext(16) und (17).
+    ''' </summary>
+    Private Function ReplaceInLabels(code As Integer, text As String, werte As String) As String
+        Dim teile() As String = werte.Split("*"c)
+        Return "Code" & code & " " & text & teile(0) & " " & messageboxtext(16) & teile(1) & messageboxtext(17)
+    End Function
+
 End Class

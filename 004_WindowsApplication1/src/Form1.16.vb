@@ -15,7 +15,7 @@ Partial Public Class Form1
     Public Class StartEventArgs
         Inherits System.EventArgs
     End Class
-    Public Class badpflege_class
+    Public Class modul_cent
 
 
         Public Badposition(24) As String ' es gibt 25 Units; hier werden die Badpositionen eingetragen, die beim Abschluss eines Prozesses gepflegt werden und so Gestartet auf true gefahren werden

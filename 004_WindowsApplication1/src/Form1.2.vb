@@ -34,15 +34,15 @@ Partial Public Class Form1
     ''' <summary>
     ''' Upper bound 24 gives 25 entries, indices 0 to 24.
     ''' </summary>
-    Dim typnummer(24) As Integer
+    Public typnummer(24) As Integer
 
     ''' <summary>
     ''' VB array sizes are upper bounds, so this is 6 rows (0 to 5) by 25 devices (0 to 24). The
     ''' same reading applies to every array declared in this class.
     ''' </summary>
-    Dim Strom_set(5, 24) As Integer
-    Dim zeit_set(5, 24) As String
-    Dim Spannung_set(5, 24) As Integer
+    Public Strom_set(5, 24) As Integer
+    Public zeit_set(5, 24) As String
+    Public Spannung_set(5, 24) As Integer
 
     ''' <summary>
     ''' Queue is first-in first-out, so a value is dequeued only after every value enqueued before
@@ -92,7 +92,7 @@ Partial Public Class Form1
     ''' leaves it unchanged, so small increments stop registering on large totals. Five rows by 25
     ''' devices.
     ''' </summary>
-    Dim AH_zaehler(4, 24) As Single
+    Public AH_zaehler(4, 24) As Single
     Dim Beeper_on_off(24) As Integer
     Dim Schutzpotenzial(24) As Integer
     Dim Externe_Steuerung(24) As Integer
@@ -102,7 +102,7 @@ Partial Public Class Form1
     Dim Powerboost(24) As Integer
 
     Dim Sprachwahl(24) As Integer
-    Dim Seriennummer(24) As Integer
+    Public Seriennummer(24) As Integer
     ''' <summary>
     ''' One Dim with mixed As clauses. Prozessname and Auftragsnummer are String, Restzeit is
     ''' Integer, and Step_aktuell is String with 9 rows. status_step_pogramm and flaeche_comport are
