@@ -66,6 +66,10 @@ Partial Public Class Form1
         End Try
     End Function
 
+    Private Sub Timer1_Tick() Handles Timer1.Tick
+        Datentrigger(99)
+    End Sub
+
     Public Function daten_CC_comport()
 
         Dim ComPort_Array() As cc_comport = {Cc_comport1, Cc_comport2, Cc_comport3, Cc_comport4, Cc_comport5, Cc_comport6, Cc_comport7, _

@@ -85,6 +85,7 @@ Partial Public Class Form1
                         con.Close()
                         Return ergebnis_datenbankstruktur_pruefen
                     Catch ex As Exception
+                        con.Close()
                     End Try
 
                 Case "Anwendung_Start"
