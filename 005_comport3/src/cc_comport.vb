@@ -27,6 +27,8 @@ Public Class cc_comport
     Public prozess_anpassen_aktueller_Prozessstep As Integer
     Public positiv_Stromplan, positiv_Fertigungsauftrag1, positiv_Fertigungsauftrag2, positiv_Arbeitsgangnummer, positiv_Materialnummer_1, positiv_Materialnummer_2, positiv_Materialnummer_3, positiv_Materialnummer_4, positiv_Kurztext, positiv_Sollarbeitsplatz, positiv_Eckstart, positiv_Eckende, positiv_Sollmenge, positiv_Istmenge, positiv_Ausschussmenge, positiv_Belagfläche, positiv_Kunde, positiv_Startzeit_ist, positiv_Endzeit_ist, positiv_Gleichrichter_ID, positiv_Einsatzmenge, positiv_Personalnummer, positiv_Schutzpotenzial_1, positiv_Vornickel_Stromdichte, positiv_Vornickel_Vorgabezeit, positiv_Vornickel_Schutzpotenzial, positiv_Vornickel_Autostart, positiv_Vornickel_Autostartverzögerung, positiv_Einbetten_Stromdichte, positiv_Einbetten_Vorgabezeit, positiv_Einbetten_Schutzpotenzial, positiv_Belegen_Seiten As String
     Public positiv_Belegen_Stromdichte(3), positiv_Belegen_Vorgabezeit(3), positiv_Belegen_Wiederholungen(3), positiv_Belegen_Schutzpotenzial(3) As String
+    Public Sub cc_comport_start(ByVal mydata As DataTable)
+    End Sub
     Public Sub CC_comport_daten_abfragen()
     End Sub
     Public Sub CC_comport_daten_lesen()
