@@ -1,0 +1,78 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+Imports WindowsApplication1
+
+''' <summary>
+''' Startet das Programm so, wie My.MyApplication es tut (Standardinstanz von Form1, Load beim
+''' Anzeigen), auf einer frischen Datenbank aus raltedor_DB.sql. Meldungsfenster werden vom
+''' Meldungs_Timer geschlossen und ihr Text in Meldungen gesammelt.
+''' </summary>
+Public Module Programm
+    Public Meldungen As New List(Of String)
+    Private WithEvents Meldungs_Timer As New Timer With {.Interval = 50}
+
+    Public ReadOnly Property Quellordner As String
+        Get
+            Return IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Programm).Assembly.Location), "..", "..", "..", ".."))
+        End Get
+    End Property
+
+    Public Function Neue_Datenbank() As String
+        Dim pfad As String = IO.Path.Combine(IO.Path.GetTempPath(), "ksq_test_" & Guid.NewGuid().ToString("N") & ".sqlite")
+        Using con As New SQLiteConnection("Data Source=" & pfad)
+            con.Open()
+            Using cmd As New SQLiteCommand(IO.File.ReadAllText(IO.Path.Combine(Quellordner, "004_WindowsApplication1", "src", "raltedor_DB.sql")), con)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Return pfad
+    End Function
+
+    Public Function Sql(datenbank As String, befehl As String) As Object
+        Using con As New SQLiteConnection("Data Source=" & datenbank)
+            con.Open()
+            Using cmd As New SQLiteCommand(befehl, con)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Public Function Starten(Optional datenbank As String = Nothing, Optional sprache As Integer = 0) As Form1
+        My.MySettings.Default.Setting_Datenbanklink = If(datenbank, Neue_Datenbank())
+        My.MySettings.Default.sprache = sprache
+        Meldungen.Clear()
+        Meldungs_Timer.Start()
+        Dim f As Form1 = My.MyProject.Forms.Form1
+        f.Show()
+        Warten(300)
+        Return f
+    End Function
+
+    Public Sub Beenden()
+        If My.MyProject.Forms.m_Form1 IsNot Nothing Then
+            My.MyProject.Forms.Form1.Close()
+            My.MyProject.Forms.Form1 = Nothing
+        End If
+        Warten(100)
+        Meldungs_Timer.Stop()
+    End Sub
+
+    Public Sub Warten(ms As Integer)
+        Dim ende As Date = Now.AddMilliseconds(ms)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While Now < ende
+    End Sub
+
+    Private Sub Meldungen_schliessen() Handles Meldungs_Timer.Tick
+        For Each fenster As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Dim text As FieldInfo = fenster.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text IsNot Nothing Then
+                Meldungen.Add(CStr(text.GetValue(fenster)))
+                fenster.DialogResult = If(fenster.AcceptButton IsNot Nothing, fenster.AcceptButton.DialogResult, DialogResult.OK)
+                fenster.Close()
+            End If
+        Next
+    End Sub
+End Module
