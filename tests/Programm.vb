@@ -38,20 +38,20 @@ Public Module Programm
     End Function
 
     Public Function Starten(Optional datenbank As String = Nothing, Optional sprache As Integer = 0) As Form1
-        My.MySettings.Default.Setting_Datenbanklink = If(datenbank, Neue_Datenbank())
-        My.MySettings.Default.sprache = sprache
+        Global.WindowsApplication1.My.MySettings.Default.Setting_Datenbanklink = If(datenbank, Neue_Datenbank())
+        Global.WindowsApplication1.My.MySettings.Default.sprache = sprache
         Meldungen.Clear()
         Meldungs_Timer.Start()
-        Dim f As Form1 = My.MyProject.Forms.Form1
+        Dim f As Form1 = Global.WindowsApplication1.My.MyProject.Forms.Form1
         f.Show()
         Warten(300)
         Return f
     End Function
 
     Public Sub Beenden()
-        If My.MyProject.Forms.m_Form1 IsNot Nothing Then
-            My.MyProject.Forms.Form1.Close()
-            My.MyProject.Forms.Form1 = Nothing
+        If Global.WindowsApplication1.My.MyProject.Forms.m_Form1 IsNot Nothing Then
+            Global.WindowsApplication1.My.MyProject.Forms.Form1.Close()
+            Global.WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
         End If
         Warten(100)
         Meldungs_Timer.Stop()

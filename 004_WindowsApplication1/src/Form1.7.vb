@@ -132,7 +132,14 @@ Partial Public Class Form1
                             cmd.Connection = con
                             con.Open()
                             cmd.CommandText = db_command_str
+                            cmd.Parameters.Clear()
+                            If TypeOf e Is comport3.cc_comport.db_parameter Then
+                                For Each wert In CType(e, comport3.cc_comport.db_parameter).Werte
+                                    cmd.Parameters.AddWithValue(wert.Key, wert.Value)
+                                Next
+                            End If
                             cmd.ExecuteNonQuery()
+                            cmd.Parameters.Clear()
                             con.Close()
                             Return PE_Datentabelle_negativ
                         End If

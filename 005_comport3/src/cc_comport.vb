@@ -124,8 +124,22 @@ Public Class cc_comport
     Private Sub einstellungen_speichern() Handles TextBox2.Leave
         Dim open As String = "0"
         If Start.Enabled = False Then open = "1"
-        RaiseEvent db_aktion("update comport_config set Comport = '" & CB_Comports.Text.Replace("'", "''") & "', Baudrate = '" & CB_Baudrate.Text.Replace("'", "''") & "', Geoeffnet = '" & open & "', ""3"" = '" & TextBox2.Text.Replace("'", "''") & "' where Element = '" & Me.Name & "'", "CC_comport_update", EventArgs.Empty)
+        Dim parameter As New db_parameter
+        parameter.Werte.Add("@Comport", CB_Comports.Text)
+        parameter.Werte.Add("@Baudrate", CB_Baudrate.Text)
+        parameter.Werte.Add("@Geoeffnet", open)
+        parameter.Werte.Add("@Bezeichnung", TextBox2.Text)
+        parameter.Werte.Add("@Element", Me.Name)
+        RaiseEvent db_aktion("update comport_config set Comport = @Comport, Baudrate = @Baudrate, Geoeffnet = @Geoeffnet, ""3"" = @Bezeichnung where Element = @Element", "CC_comport_update", parameter)
     End Sub
+
+    ''' <summary>
+    ''' Values for the @ placeholders of a db_aktion command; Form1 binds them as parameters.
+    ''' </summary>
+    Public Class db_parameter
+        Inherits EventArgs
+        Public Werte As New Dictionary(Of String, Object)
+    End Class
 
     ''' <summary>
     ''' Sends the status request. Skipped while the port is closed or a transfer holds it.
