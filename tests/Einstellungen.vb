@@ -15,4 +15,65 @@ Public Class Einstellungen
         Warten(300)
         Assert.That(Meldungen, Has.Some.Contains("korrekte Zeitangabe"))
     End Sub
+
+    <Test>
+    Public Sub Datenbank_Link_waehlt_neue_Datei_fuer_alle_folgenden_Aktionen()
+        Dim f = Starten()
+        Dim andere = Neue_Datenbank()
+        f.TSI_Settings.PerformClick()
+        Datei = andere
+        f.Button4.PerformClick()
+        Warten(500)
+        Assert.That(f.TextBox6.Text, [Is].EqualTo("DATA source=" & andere))
+        f.TextBox_gruen.Focus()
+        f.TextBox_gruen.Text = "0001500"
+        f.TextBox_orange.Focus()
+        Warten(200)
+        Assert.That(Sql(andere, "select ""1"" from comport_config where Element = 'Eingriffzeiten'"), [Is].EqualTo("000h15m00s"))
+    End Sub
+
+    <Test>
+    Public Sub Sprache_Englisch_gilt_sofort_und_beim_naechsten_Start()
+        Dim db = Neue_Datenbank()
+        Dim f = Starten(db)
+        Assert.That(f.TSI_Settings.Text, [Is].EqualTo("Einstellungen"))
+        f.ComboBox1.SelectedIndex = 1
+        Assert.That(f.TSI_Settings.Text, [Is].EqualTo("Settings"))
+        Assert.That(f.Prozsseditor2.labels(6), [Is].EqualTo("Please enter Process name!"))
+        Assert.That(Global.WindowsApplication1.My.MySettings.Default.sprache, [Is].EqualTo(1))
+        Beenden()
+        f = Starten(db, Global.WindowsApplication1.My.MySettings.Default.sprache)
+        Assert.That(f.ComboBox1.SelectedIndex, [Is].EqualTo(1))
+        Assert.That(f.TSI_Settings.Text, [Is].EqualTo("Settings"))
+    End Sub
+
+    <Test>
+    Public Sub Logintervall_gilt_ab_erstem_Klick_und_beim_naechsten_Start()
+        Dim db = Neue_Datenbank()
+        Dim f = Starten(db)
+        f.TSI_Settings.PerformClick()
+        f.NUD_Speicherintervall_LOG.Value = 30
+        f.B_save_LOG_intervall.PerformClick()
+        Assert.That(f.Timer2.Interval, [Is].EqualTo(30000))
+        Beenden()
+        f = Starten(db)
+        Assert.That(f.NUD_Speicherintervall_LOG.Value, [Is].EqualTo(30))
+        Assert.That(f.Timer2.Interval, [Is].EqualTo(30000))
+    End Sub
+
+    <Test>
+    Public Sub Eingriffzeiten_werden_gespeichert_und_beim_Start_gesetzt()
+        Dim db = Neue_Datenbank()
+        Dim f = Starten(db)
+        f.TSI_Settings.PerformClick()
+        f.TextBox_rot.Focus()
+        f.TextBox_rot.Text = "0031005"
+        f.TextBox_gruen.Focus()
+        Warten(200)
+        Beenden()
+        f = Starten(db)
+        Assert.That(f.TextBox_rot.Text, [Is].EqualTo("003h10m05s"))
+        Assert.That(f.Diagramme11.Legende6.Text, [Is].EqualTo("<003h10m"))
+        Assert.That(Meldungen, [Is].Empty)
+    End Sub
 End Class

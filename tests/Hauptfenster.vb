@@ -20,4 +20,12 @@ Public Class Hauptfenster
         Next
         Assert.That(Meldungen, [Is].Empty)
     End Sub
+
+    <Test>
+    Public Sub Schliessen_sperrt_weitere_Schreibzugriffe_der_Bausteine()
+        Dim f = Starten()
+        Assert.That(f.Display_Com_Port1.formload_aktiv, [Is].EqualTo(0))
+        f.Close()
+        Assert.That({f.Display_Com_Port1.formload_aktiv, f.Display_Com_Port4.formload_aktiv, f.Imort_export1.formload_aktiv}, [Is].All.EqualTo(1))
+    End Sub
 End Class

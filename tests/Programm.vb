@@ -65,8 +65,24 @@ Public Module Programm
         Loop While Now < ende
     End Sub
 
+    ''' <summary>
+    ''' Pfad, mit dem der Timer den nächsten Datei-Dialog beantwortet; Nothing bricht ihn ab.
+    ''' </summary>
+    Public Datei As String
+
     Private Sub Meldungen_schliessen() Handles Meldungs_Timer.Tick
         For Each fenster As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Dim dialog As FieldInfo = fenster.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If dialog IsNot Nothing AndAlso fenster.Visible Then
+                Dim d As Object = dialog.GetValue(fenster)
+                Dim feld = Function(name As String) d.GetType().BaseType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                If Datei Is Nothing Then
+                    CType(feld("cancelButton"), Button).PerformClick()
+                Else
+                    CType(feld("fileNameComboBox"), ComboBox).Text = Datei
+                    CType(feld("openSaveButton"), Button).PerformClick()
+                End If
+            End If
             Dim text As FieldInfo = fenster.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text IsNot Nothing Then
                 Meldungen.Add(CStr(text.GetValue(fenster)))

@@ -27,7 +27,7 @@ Partial Public Class Form1
 
         Try
             For i = 0 To 23
-                If cc_comport(i).Start.Enabled = True Then
+                If cc_comport(i).Start.Enabled = False Then
                     '-------------------------------------------------------
                     '-TextFelder mit deb Namen der Boxen auffüllen
                     'f1
@@ -103,7 +103,7 @@ Partial Public Class Form1
             '-Buttons Farbe und enable ändern----------------------------------------------
             Try
                 For i = 0 To 23
-                    If cc_comport(i).Start.Enabled = True Then
+                    If cc_comport(i).Start.Enabled = False Then
                         Button_arr(i).Enabled = True
                         Button_arr(i).BackColor = Color.MediumSeaGreen
                         If cc_comport(i).no_data = 1 Then
