@@ -70,6 +70,11 @@ Public Module Programm
     ''' </summary>
     Public Datei As String
 
+    ''' <summary>
+    ''' Knopf, mit dem der Timer Meldungen mit Auswahl beantwortet (sonst der erste Knopf).
+    ''' </summary>
+    Public Antwort As DialogResult = DialogResult.Yes
+
     Private Sub Meldungen_schliessen() Handles Meldungs_Timer.Tick
         For Each fenster As Form In Application.OpenForms.Cast(Of Form).ToList()
             Dim dialog As FieldInfo = fenster.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -86,8 +91,9 @@ Public Module Programm
             Dim text As FieldInfo = fenster.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text IsNot Nothing Then
                 Meldungen.Add(CStr(text.GetValue(fenster)))
-                fenster.DialogResult = If(fenster.AcceptButton IsNot Nothing, fenster.AcceptButton.DialogResult, DialogResult.OK)
-                fenster.Close()
+                Dim knoepfe = CType(fenster.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fenster), Button()).Where(Function(b) b IsNot Nothing)
+                Dim knopf As Button = If(knoepfe.FirstOrDefault(Function(b) b.Text = Antwort.ToString), knoepfe.First())
+                knopf.PerformClick()
             End If
         Next
     End Sub

@@ -42,7 +42,7 @@ Partial Public Class Form1
         TextBox6.Text = datenbanklink
 
         db_aktion("SELECT * FROM comport_config WHERE Element = 'Dateilink'", "Reader-Dateilink_lizenz", EventArgs.Empty)
-        If dateilink_lizenz <> "" Then lizenz_einlesen()
+        If dateilink_lizenz <> "" Then lizenz_einlesen() Else lizenz_daten = ""
         db_aktion("SELECT * FROM comport_config WHERE Element = 'Eingriffzeiten'", "Reader-eingriffzeiten", EventArgs.Empty)
         eingriffzeiten(TextBox_gruen.Text, "grün")
         eingriffzeiten(TextBox_orange.Text, "orange")

@@ -221,7 +221,7 @@ Partial Class cc_comport
     Public WithEvents Lizenz As System.Windows.Forms.Label
     Public WithEvents Softwareversion As System.Windows.Forms.Label
     Public WithEvents Start As System.Windows.Forms.Button
-    Friend WithEvents Stopp As System.Windows.Forms.Button
+    Public WithEvents Stopp As System.Windows.Forms.Button
     Friend WithEvents B_Refresh As System.Windows.Forms.Button
     Public WithEvents B_maueller_Betrieb As System.Windows.Forms.Button
     Public WithEvents B_KSQ_Betrieb As System.Windows.Forms.Button

@@ -34,7 +34,8 @@
 ' Model: a current step runs from its start to its end value over its time; the voltage is
 ' 1.5 V plus 1 ohm times the current. In voltage mode the current is (U - 1.5 V) / 1 ohm, held
 ' at the step's limit. A positive set becomes steps 200 (Vornickel), 310/320 per side and
-' repeat (Belegen; 310 with several sides, 320 with one) and 400 (Einbetten).
+' repeat (Belegen; 310 with several sides, 320 with one) and 400 (Einbetten); each Belegen and
+' Einbetten step waits for GO at its start (status 4), where skip passes it and extra repeats it.
 Module ksq_stub
 
     Const adresse As String = "001"
@@ -43,6 +44,8 @@ Module ksq_stub
         Public Code As Integer
         Public Anfang, Ende, Dauer, Limit As Double
         Public Seite, Seiten, Wiederholung, Wiederholungen As Integer
+        ' Belegen- und Einbetten-schritte warten an ihrem anfang auf GO (status 4)
+        Public Warten As Boolean
         Function Kopie() As Schritt
             Return DirectCast(MemberwiseClone(), Schritt)
         End Function
@@ -61,6 +64,20 @@ Module ksq_stub
         Function Laenge() As Double
             Return Schritte.Sum(Function(s) s.Dauer)
         End Function
+
+        ' setzt die programmzeit: am anfang eines wartenden schritts status 4, am ende status 2
+        Sub Gehe_zu(ByVal neue_zeit As Double)
+            Dim beginn As Double
+            Zeit = neue_zeit
+            If Zeit >= Laenge() Then
+                Zeit = Laenge()
+                Status = 2
+            ElseIf Schritte(Index(beginn)).Warten And Zeit = beginn Then
+                Status = 4
+            Else
+                Status = 0
+            End If
+        End Sub
 
         ' index des laufenden schritts und sein beginn auf der programmzeit
         Function Index(ByRef beginn As Double) As Integer
@@ -137,7 +154,10 @@ Module ksq_stub
         Console.WriteLine(Now.ToString("HH:mm:ss") & " command " & befehl & " data " & f(0).Substring(4))
         Select Case befehl
             Case "1"c
-                If k.Status = 4 Or k.Status = 2 Then
+                If k.Status = 4 And k.Zeit > 0 Then
+                    ' weiter nach einem wartenden schritt
+                    k.Status = 0
+                ElseIf k.Status = 4 Or k.Status = 2 Then
                     ' eine startzeit über 2 s setzt das programm an dieser stelle fort
                     If k.Startzeit > 2 Then k.Zeit = k.Startzeit Else k.Zeit = 0
                     k.Wiederholung_ist = 0
@@ -146,13 +166,13 @@ Module ksq_stub
             Case "2"c
                 kanaele(kanal) = New Kanal
             Case "3"c
-                If k.Status = 0 And k.Schritte.Count > 0 Then
+                If (k.Status = 0 Or k.Status = 4) And k.Schritte.Count > 0 Then
                     Dim beginn As Double
                     Dim i As Integer = k.Index(beginn)
-                    k.Zeit = beginn + k.Schritte(i).Dauer
+                    k.Gehe_zu(beginn + k.Schritte(i).Dauer)
                 End If
             Case "4"c
-                If k.Status = 0 And k.Schritte.Count > 0 Then
+                If (k.Status = 0 Or k.Status = 4) And k.Schritte.Count > 0 Then
                     Dim beginn As Double
                     Dim i As Integer = k.Index(beginn)
                     k.Schritte.Insert(i + 1, k.Schritte(i).Kopie())
@@ -206,10 +226,10 @@ Module ksq_stub
         For s = 1 To seiten
             Dim wdh As Integer = Math.Max(1, Val(f(40 + s)))
             For w = 1 To wdh
-                If Val(f(36 + s)) > 0 Then k.Schritte.Add(New Schritt With {.Code = If(seiten > 1, 310, 320), .Anfang = Val(f(32 + s)), .Ende = Val(f(32 + s)), .Dauer = Val(f(36 + s)), .Seite = s, .Seiten = seiten, .Wiederholung = w, .Wiederholungen = wdh})
+                If Val(f(36 + s)) > 0 Then k.Schritte.Add(New Schritt With {.Code = If(seiten > 1, 310, 320), .Anfang = Val(f(32 + s)), .Ende = Val(f(32 + s)), .Dauer = Val(f(36 + s)), .Seite = s, .Seiten = seiten, .Wiederholung = w, .Wiederholungen = wdh, .Warten = True})
             Next
         Next
-        If Val(f(30)) > 0 Then k.Schritte.Add(New Schritt With {.Code = 400, .Anfang = Val(f(29)), .Ende = Val(f(29)), .Dauer = Val(f(30))})
+        If Val(f(30)) > 0 Then k.Schritte.Add(New Schritt With {.Code = 400, .Anfang = Val(f(29)), .Ende = Val(f(29)), .Dauer = Val(f(30)), .Warten = True})
         art = 1
         k.Art = 1
         k.Name = f(1)
@@ -240,7 +260,17 @@ Module ksq_stub
         For Each k In kanaele
             k.Ah += k.Strom / 1000.0 * dt / 3600.0
             If k.Status = 0 Then
+                Dim beginn As Double
+                Dim vorher As Integer = k.Index(beginn)
                 k.Zeit += dt
+                ' ein wartender schritt hält das programm an seinem anfang an
+                For j = vorher + 1 To k.Index(beginn)
+                    If k.Schritte(j).Warten Then
+                        k.Zeit = k.Schritte.Take(j).Sum(Function(s) s.Dauer)
+                        k.Status = 4
+                        Exit For
+                    End If
+                Next
                 Do While k.Status = 0 And k.Zeit >= k.Laenge
                     If k.Wiederholung_ist < k.Autowiederholungen And k.Laenge > 0 Then
                         k.Wiederholung_ist += 1
