@@ -53,9 +53,11 @@ Public Class Bootloader
             hex_zeile_anz = update_array.Length \ 128
             restzahlen = update_array.Length Mod 128
 
-            ' Cancel skips the transfer and only closes the port.
+            ' Cancel skips the transfer and only closes the port. OK shows the cancel button again,
+            ' which a cancel of an earlier run has hidden.
             Select Case MessageBox.Show(Messagebox_text(4), Softwareversion_text(4), MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
                 Case DialogResult.OK
+                    Stopp_Update.Visible = True
                 Case DialogResult.Cancel
                     GoTo uncl_fehler
             End Select

@@ -98,7 +98,6 @@ Partial Public Class Form1
                 lizenz_einlesen()
 
             End If
-            lizenz_einlesen()
         End If
     End Sub
 

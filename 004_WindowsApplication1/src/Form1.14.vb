@@ -273,10 +273,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Only the control states are reset. Typed values stay in the boxes until PRE_anzeige_refresh
-    ''' runs on a position change.
+    ''' The control states are reset and PRE_anzeige_refresh puts the stored values of the
+    ''' position back into the boxes.
     ''' </summary>
     Private Sub B_PRE_Zuordnung_abbrechen_Click(sender As Object, e As EventArgs) Handles B_PRE_Zuordnung_abbrechen.Click
+        PRE_anzeige_refresh()
         TB_PRE_Prozessname.Enabled = False
         TB_PRE_Prozessname.BackColor = SystemColors.ActiveCaption
         B_PRE_Zuordnung_aendern.Enabled = True
@@ -395,9 +396,7 @@ Partial Public Class Form1
         Try
             TB_PRE_Prozessname.Text = pre.Prozessname(position)
 
-            ' Current and amp-hour values are shown from column 1 only.
-            TB_pre_Strom_aktuell.Text = pre.Strom_aktuell(position, 1)
-            TB_pre_ah_aktuell.Text = pre.AH_summe_PRE(position, 1)
+            PRE_strom_ah_anzeigen()
             TB_PRE_Dossierte_Menge_1.Text = pre.Dossierte_Menge(position, 1)
             TB_PRE_Dossierte_Menge_2.Text = pre.Dossierte_Menge(position, 2)
             TB_PRE_Dossierte_Menge_3.Text = pre.Dossierte_Menge(position, 3)
@@ -442,6 +441,25 @@ Partial Public Class Form1
             MessageBox.Show(New Diagnostics.StackTrace(ex, True).ToString & vbNewLine & "-/-" & ex.Message)
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Current and Ah of the chosen bath position: the sum over the units assigned to it. Both are
+    ''' written per unit index (unit u is index u - 1), the Ah already summed over the type's
+    ''' channels, the current per channel.
+    ''' </summary>
+    Private Sub PRE_strom_ah_anzeigen()
+        Dim position As Integer = NUD_PRE_Position.Value
+        Dim strom As Integer = 0
+        Dim ah As Single = 0
+        For u As Integer = 1 To 24
+            If pre.Zuordnung_Units(position, u) = "1" Then
+                strom += pre.Strom_aktuell(u - 1, 1) + pre.Strom_aktuell(u - 1, 2) + pre.Strom_aktuell(u - 1, 3) + pre.Strom_aktuell(u - 1, 4)
+                ah += CSng(pre.AH_summe_PRE(u - 1, 0))
+            End If
+        Next
+        TB_pre_Strom_aktuell.Text = strom.ToString
+        TB_pre_ah_aktuell.Text = ah.ToString
     End Sub
 #End Region
 

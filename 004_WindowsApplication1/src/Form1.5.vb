@@ -601,9 +601,8 @@ Partial Public Class Form1
 
                 End Try
 
-                ' This is written on every unit pass. An index outside pre.AH_summe_PRE throws to
-                ' the outer handler and skips the remaining units.
-                TB_pre_ah_aktuell.Text = pre.AH_summe_PRE(NUD_PRE_Position.Value, 0)
+                ' This is written on every unit pass, for the bath position chosen on the PRE screen.
+                PRE_strom_ah_anzeigen()
 
                 'leere kanäle
                 Try

@@ -772,6 +772,9 @@ Partial Public Class Form1
                                     Else
                                         Imort_export1.CB_auto_loeschen.Checked = False
                                     End If
+                                    ' Cleared here too, for when no box changed and no event
+                                    ' cleared it; else the user's first change is not saved.
+                                    Imort_export1.formload_aktiv = 0
                                 Catch ex As Exception
                                     Imort_export1.CB_autoimport.Checked = False
                                     Imort_export1.CB_autoexport.Checked = False

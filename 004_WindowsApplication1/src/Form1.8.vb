@@ -183,118 +183,118 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Unit_n selects the zero-based unit index n − 1, which matches the LogN table number and the
-    ''' queue index.
+    ''' queue index, and redraws like the unit buttons on the diagram screen (a_geclick).
     ''' </summary>
     Private Sub Unit_1_Click(sender As System.Object, e As System.EventArgs) Handles Unit_1.Click
-        diagramm_gewaelt = 0
+        a_geclick(0)
     End Sub
 
     Private Sub Unit_2_Click(sender As System.Object, e As System.EventArgs) Handles Unit_2.Click
-        diagramm_gewaelt = 1
+        a_geclick(1)
     End Sub
 
     Private Sub Unit_3_Click(sender As System.Object, e As System.EventArgs) Handles Unit_3.Click
-        diagramm_gewaelt = 2
+        a_geclick(2)
     End Sub
 
     Private Sub Unit_4_Click(sender As System.Object, e As System.EventArgs) Handles Unit_4.Click
-        diagramm_gewaelt = 3
+        a_geclick(3)
     End Sub
 
     Private Sub Unit_5_Click(sender As System.Object, e As System.EventArgs) Handles Unit_5.Click
-        diagramm_gewaelt = 4
+        a_geclick(4)
     End Sub
 
     Private Sub Unit_6_Click(sender As System.Object, e As System.EventArgs) Handles Unit_6.Click
-        diagramm_gewaelt = 5
+        a_geclick(5)
     End Sub
 
     Private Sub Unit_7_Click(sender As System.Object, e As System.EventArgs) Handles Unit_7.Click
-        diagramm_gewaelt = 6
+        a_geclick(6)
     End Sub
 
     Private Sub Unit_8_Click(sender As System.Object, e As System.EventArgs) Handles Unit_8.Click
-        diagramm_gewaelt = 7
+        a_geclick(7)
 
     End Sub
 
     Private Sub Unit_9_Click(sender As System.Object, e As System.EventArgs) Handles Unit_9.Click
-        diagramm_gewaelt = 8
+        a_geclick(8)
 
     End Sub
 
     Private Sub Unit_10_Click(sender As System.Object, e As System.EventArgs) Handles Unit_10.Click
-        diagramm_gewaelt = 9
+        a_geclick(9)
 
     End Sub
 
     Private Sub Unit_11_Click(sender As System.Object, e As System.EventArgs) Handles Unit_11.Click
-        diagramm_gewaelt = 10
+        a_geclick(10)
 
     End Sub
 
     Private Sub Unit_12_Click(sender As System.Object, e As System.EventArgs) Handles Unit_12.Click
-        diagramm_gewaelt = 11
+        a_geclick(11)
 
     End Sub
 
     Private Sub Unit_13_Click(sender As System.Object, e As System.EventArgs) Handles Unit_13.Click
-        diagramm_gewaelt = 12
+        a_geclick(12)
 
     End Sub
 
     Private Sub Unit_14_Click(sender As System.Object, e As System.EventArgs) Handles Unit_14.Click
-        diagramm_gewaelt = 13
+        a_geclick(13)
 
     End Sub
 
     Private Sub Unit_15_Click(sender As System.Object, e As System.EventArgs) Handles Unit_15.Click
-        diagramm_gewaelt = 14
+        a_geclick(14)
 
     End Sub
 
     Private Sub Unit_16_Click(sender As System.Object, e As System.EventArgs) Handles Unit_16.Click
-        diagramm_gewaelt = 15
+        a_geclick(15)
 
     End Sub
 
     Private Sub Unit_17_Click(sender As System.Object, e As System.EventArgs) Handles Unit_17.Click
-        diagramm_gewaelt = 16
+        a_geclick(16)
 
     End Sub
 
     Private Sub Unit_18_Click(sender As System.Object, e As System.EventArgs) Handles Unit_18.Click
-        diagramm_gewaelt = 17
+        a_geclick(17)
 
     End Sub
 
     Private Sub Unit_19_Click(sender As System.Object, e As System.EventArgs) Handles Unit_19.Click
-        diagramm_gewaelt = 18
+        a_geclick(18)
 
     End Sub
 
     Private Sub Unit_20_Click(sender As System.Object, e As System.EventArgs) Handles Unit_20.Click
-        diagramm_gewaelt = 19
+        a_geclick(19)
 
     End Sub
 
     Private Sub Unit_21_Click(sender As System.Object, e As System.EventArgs) Handles Unit_21.Click
-        diagramm_gewaelt = 20
+        a_geclick(20)
 
     End Sub
 
     Private Sub Unit_22_Click(sender As System.Object, e As System.EventArgs) Handles Unit_22.Click
-        diagramm_gewaelt = 21
+        a_geclick(21)
 
     End Sub
 
     Private Sub Unit_23_Click(sender As System.Object, e As System.EventArgs) Handles Unit_23.Click
-        diagramm_gewaelt = 22
+        a_geclick(22)
 
     End Sub
 
     Private Sub Unit_24_Click(sender As System.Object, e As System.EventArgs) Handles Unit_24.Click
-        diagramm_gewaelt = 23
+        a_geclick(23)
 
     End Sub
     Public Sub zeitfenster(Zeitraum_command As Int32, Zeitraum_adress_transfer As String, e As System.EventArgs) Handles Diagramme11.zeitraum
@@ -306,7 +306,8 @@ Partial Public Class Form1
         '4 = 3 Monate
         '5 = 1 Jahr()
         zeitraum_diagramm = Zeitraum_command
-        ' Q_Unit is taken from the last Unit_n menu choice, not from the event arguments.
+        ' Q_Unit is taken from the last unit choice (button or Unit_n menu), not from the event
+        ' arguments.
         Q_Unit = diagramm_gewaelt
         ' There is one queue per period index for the chosen unit. zeitraum_diagramm selects the
         ' entry, so it must stay within 0 to 6.

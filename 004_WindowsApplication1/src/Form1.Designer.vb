@@ -2859,6 +2859,7 @@ Partial Class Form1
         '
         'Crypto1
         '
+        Me.Crypto1.Location = New System.Drawing.Point(3, 392)
         Me.Crypto1.Name = "Crypto1"
         Me.Crypto1.Visible = False
         '
