@@ -2,57 +2,10 @@ Imports System.Reflection
 Imports WindowsApplication1
 
 ''' <summary>
-''' Hilfen der Weitere_Tests: Meldungen und Datei-Dialoge beantworten, Klicks, Warten auf ein
-''' Ergebnis und eine KSQ-Attrappe an Cc_comport1 mit geladenem Programm.
+''' Hilfen der Weitere_Tests: Klicks, Warten auf ein Ergebnis und eine KSQ-Attrappe an Cc_comport1
+''' mit geladenem Programm.
 ''' </summary>
 Public Module Weitere_Hilfen
-    Private Antwort As String
-    Private WithEvents Antwort_Timer As New Timer With {.Interval = 40}
-
-    ''' <summary>
-    ''' Startet Form1 wie Programm.Starten; Meldungen und Datei-Dialoge beantwortet danach der
-    ''' Timer hier statt dem in Programm: Meldungen mit dem ersten Knopf (OK, Ja), ihr Text kommt
-    ''' in Meldungen, Datei-Dialoge mit dem Pfad aus Datei_waehlen.
-    ''' </summary>
-    Public Function Starten_und_bestaetigen(Optional datenbank As String = Nothing) As Form1
-        Dim f As Form1 = Starten(datenbank)
-        CType(GetType(Programm).GetField("_Meldungs_Timer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer).Stop()
-        Antwort_Timer.Start()
-        Return f
-    End Function
-
-    ''' <summary>
-    ''' Pfad für die folgenden Datei-Dialoge, Nothing bricht sie ab.
-    ''' </summary>
-    Public Sub Datei_waehlen(pfad As String)
-        Antwort = pfad
-    End Sub
-
-    Public Sub Antworten_beenden()
-        Antwort_Timer.Stop()
-        Antwort = Nothing
-    End Sub
-
-    Private Sub Antworten() Handles Antwort_Timer.Tick
-        Dim feld = Function(o As Object, typ As Type, name As String) typ.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
-        For Each fenster As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not fenster.Visible Then Continue For
-            Dim besitzer As FieldInfo = fenster.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Dim dialog As FileDialog = If(besitzer Is Nothing, Nothing, TryCast(besitzer.GetValue(fenster), FileDialog))
-            If dialog IsNot Nothing Then
-                If Antwort Is Nothing Then
-                    CType(feld(dialog, GetType(FileDialog), "cancelButton"), Button).PerformClick()
-                Else
-                    CType(feld(dialog, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = Antwort
-                    CType(feld(dialog, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
-                End If
-            ElseIf fenster.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing Then
-                Meldungen.Add(CStr(feld(fenster, fenster.GetType(), "msgbox_text")))
-                CType(feld(fenster, fenster.GetType(), "buttons"), Button()).First(Function(k) k IsNot Nothing).PerformClick()
-            End If
-        Next
-    End Sub
-
     ''' <summary>
     ''' Löst Click aus wie ein Mausklick, auch wo die Schaltfläche je nach Verbindung der Units
     ''' gerade gesperrt oder verborgen ist.

@@ -12,7 +12,7 @@ Public Class Weitere_Tests
     Public Sub Ende()
         Beenden()
         Geraete.Stoppen()
-        Antworten_beenden()
+        Datei = Nothing
     End Sub
 
     Private Function Firmware(laenge As Integer) As String
@@ -24,7 +24,7 @@ Public Class Weitere_Tests
     Private Function Update_starten(f As Form1, port As String, datei As String) As Bootloader
         f.TSI_Settings.PerformClick()
         f.Bootloader1.TB_Comport.Text = port
-        Datei_waehlen(datei)
+        Programm.Datei = datei
         f.Bootloader1.B_Update.PerformClick()
         Return f.Bootloader1
     End Function
@@ -35,7 +35,7 @@ Public Class Weitere_Tests
         Dim empfangen As String = bin & ".empfangen"
         Dim port = Leitung(35, "/tmp/boot35")
         Attrappe("bootloader/bin/Debug/net48/bootloader_stub.exe", "/tmp/boot35 " & empfangen)
-        Dim b = Update_starten(Starten_und_bestaetigen(), port, bin)
+        Dim b = Update_starten(Starten(), port, bin)
         Assert.That(Warten_auf(Function() Meldungen.Contains(b.Messagebox_text(10))), [Is].True, String.Join(" | ", Meldungen))
         Warten(500)
         Assert.That(IO.File.ReadAllBytes(empfangen), [Is].EqualTo(IO.File.ReadAllBytes(bin)))
@@ -46,7 +46,7 @@ Public Class Weitere_Tests
     Public Sub Firmware_Update_bricht_nach_zu_vielen_NAK_ab()
         Dim port = Leitung(36, "/tmp/boot36")
         Attrappe("bootloader/bin/Debug/net48/bootloader_stub.exe", "/tmp/boot36 /tmp/boot36.bin 512")
-        Dim b = Update_starten(Starten_und_bestaetigen(), port, Firmware(1000))
+        Dim b = Update_starten(Starten(), port, Firmware(1000))
         Assert.That(Warten_auf(Function() Meldungen.Contains(b.Messagebox_text(3))), [Is].True, String.Join(" | ", Meldungen))
         Assert.That(b.Softwareversion.Text, [Is].EqualTo(b.Softwareversion_text(3)))
     End Sub
@@ -55,7 +55,7 @@ Public Class Weitere_Tests
     Public Sub Stopp_bricht_Update_ab_auch_beim_zweiten_Mal()
         Dim port = Leitung(37, "/tmp/boot37")
         Dim bin As String = Firmware(1000)
-        Dim f = Starten_und_bestaetigen()
+        Dim f = Starten()
         For versuch = 1 To 2
             Dim b = Update_starten(f, port, bin)
             Warten(500)
@@ -71,9 +71,9 @@ Public Class Weitere_Tests
         Dim zeile = Function(plan As String) plan & ";FA-" & plan & ";M1;M2;M3;M4;Kurz;AP1;;;10;1,5;Kunde;1;10;0,1;2;000:05:00;0,1;True;0;2;3;3;0;0;000:10:00;000:10:00;000:00:00;000:00:00;1;1;0;0;0,1;0,1;0;0;1;000:02:00;0,1;offen;"
         IO.File.WriteAllLines(IO.Path.Combine(ordner, "auftraege.csv"), {Kopf, zeile("SP-100"), zeile("SP-200")})
         Dim db = Neue_Datenbank()
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Settings.PerformClick()
-        Datei_waehlen(IO.Path.Combine(ordner, "auftraege.csv"))
+        Datei = IO.Path.Combine(ordner, "auftraege.csv")
         f.Imort_export1.B_Import_Link.PerformClick()
         Assert.That(Warten_auf(Function() f.Imort_export1.L_datensaetze_importiert.Text.EndsWith("3")), [Is].True)
         f.TSI_Prozess.PerformClick()
@@ -89,7 +89,7 @@ Public Class Weitere_Tests
         Dim ordner As String = Temp_Ordner()
         Dim db = Neue_Datenbank()
         Sql(db, "UPDATE comport_config SET `2` = '" & ordner & "' WHERE Element = 'Dateilink'")
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Settings.PerformClick()
         Dim ie = f.Imort_export1
         Assert.That(ie.TB_import_link.Text, [Is].EqualTo(ordner))
@@ -107,9 +107,9 @@ Public Class Weitere_Tests
         Dim db = Neue_Datenbank()
         Sql(db, "INSERT INTO Log3 (Strom1, Zeitstempel, Auftrag1, Auftrag2) VALUES (1500, 1, 'FA-1', ''), (1600, 2, 'FA-2', ''), (1700, 3, 'FA-2', 'FA-1')")
         Sql(db, "INSERT INTO Log7 (Strom1, Zeitstempel, Auftrag4) VALUES (900, 4, 'FA-1')")
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Settings.PerformClick()
-        Datei_waehlen(IO.Path.Combine(ordner, "log.csv"))
+        Datei = IO.Path.Combine(ordner, "log.csv")
         f.Imort_export1.B_export_link.PerformClick()
         f.Imort_export1.TB_fertigungsauftrag_selection.Text = "FA-1"
         f.Imort_export1.B_exportieren.PerformClick()
@@ -125,7 +125,7 @@ Public Class Weitere_Tests
         Dim ordner As String = Temp_Ordner()
         Dim db = Neue_Datenbank()
         Sql(db, "UPDATE comport_config SET `4` = '" & IO.Path.Combine(ordner, "auto.csv") & "', Field15 = '1' WHERE Element = 'Dateilink'")
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         Assert.That(f.Imort_export1.CB_autoexport.Checked, [Is].True)
         Unit_mit_Programm(f, 38)
         f.Timer2.Interval = 300
@@ -141,11 +141,11 @@ Public Class Weitere_Tests
     <Test>
     Public Sub Automatik_Haken_bleiben_nach_Neustart()
         Dim db = Neue_Datenbank()
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Settings.PerformClick()
         f.Imort_export1.CB_auto_loeschen.Checked = True
         Beenden()
-        f = Starten_und_bestaetigen(db)
+        f = Starten(db)
         Assert.That(f.Imort_export1.CB_auto_loeschen.Checked, [Is].True)
         Assert.That(f.Imort_export1.CB_autoimport.Checked, [Is].False)
     End Sub
@@ -154,7 +154,7 @@ Public Class Weitere_Tests
     Public Sub PRE_Position_zeigt_Badwerte_und_Strom_der_zugeordneten_Units()
         Dim db = Neue_Datenbank()
         Sql(db, "UPDATE PRE SET Prozessname = 'Nickel', Bezeichnung_Substanz = 'Glanz;Netzmittel;;', Intervall_Substanz = '100;200;;', Vorgabemenge_Substanz = '50;60;;', Zuordnung_Units = ';1" & String.Concat(Enumerable.Repeat(";0", 23)) & "' WHERE Badposition = 2")
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         Unit_mit_Programm(f, 39).prozess_starten(0)
         f.TSI_Raltedor_PRE.PerformClick()
         f.NUD_PRE_Position.Value = 2
@@ -169,7 +169,7 @@ Public Class Weitere_Tests
     <Test>
     Public Sub PRE_Aendern_Speichern_Abbrechen()
         Dim db = Neue_Datenbank()
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Raltedor_PRE.PerformClick()
         f.NUD_PRE_Position.Value = 3
         f.B_PRE_Zuordnung_aendern.PerformClick()
@@ -186,7 +186,7 @@ Public Class Weitere_Tests
         Assert.That(f.TB_PRE_Prozessname.Text, [Is].EqualTo("Kupfer"))
         Assert.That(f.CB_PRE_Unit_5.Checked, [Is].True)
         Beenden()
-        f = Starten_und_bestaetigen(db)
+        f = Starten(db)
         f.TSI_Raltedor_PRE.PerformClick()
         f.NUD_PRE_Position.Value = 3
         Assert.That({f.TB_PRE_Prozessname.Text, f.TB_PRE_Dosage1.Text}, [Is].EqualTo({"Kupfer", "Glanz"}))
@@ -200,21 +200,21 @@ Public Class Weitere_Tests
         Dim liz As String = IO.Path.Combine(Temp_Ordner(), "keine_unit.liz")
         IO.File.WriteAllText(liz, New String("0"c, 64))
         Dim db = Neue_Datenbank()
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Settings.PerformClick()
         f.TB_Lizenz_link.Text = "lizenz"
         f.B_Lizenz_Link.PerformClick()
         Assert.That(f.Crypto1.Visible, [Is].True)
         Assert.That(f.Settings.GetChildAtPoint(New Drawing.Point(f.Crypto1.Left + f.Crypto1.Width \ 2, f.Crypto1.Top + f.Crypto1.Height \ 2)), [Is].SameAs(f.Crypto1))
         f.TB_Lizenz_link.Text = ""
-        Datei_waehlen(Nothing)
+        Datei = Nothing
         f.B_Lizenz_Link.PerformClick()
         Assert.That(Meldungen, [Is].Empty)
-        Datei_waehlen(liz)
+        Datei = liz
         f.B_Lizenz_Link.PerformClick()
         Assert.That(f.TB_Lizenz_link.Text, [Is].EqualTo(liz))
         Beenden()
-        f = Starten_und_bestaetigen(db)
+        f = Starten(db)
         Assert.That(f.TB_Lizenz_link.Text, [Is].EqualTo(liz))
     End Sub
 
@@ -223,7 +223,7 @@ Public Class Weitere_Tests
         Dim pfad As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(Quellordner, "stubs") & ":" & pfad)
         Try
-            Dim f = Starten_und_bestaetigen()
+            Dim f = Starten()
             f.TSI_Settings.PerformClick()
             Assert.DoesNotThrow(Sub() f.B_Unterlagen.PerformClick())
         Finally
@@ -238,7 +238,7 @@ Public Class Weitere_Tests
         Dim spalten As String = "(Strom1, Strom2, Strom3, Strom4, Spannung1, Spannung2, Spannung3, Spannung4, Zeitstempel, Zeit, nn12, nn22, nn32, nn42)"
         Sql(db, "INSERT INTO Log1 " & spalten & " VALUES (1234, 0, 0, 0, '0', '0', '0', '0', " & zeit & ", 'x', '0', '0', '0', '0')")
         Sql(db, "INSERT INTO Log4 " & spalten & " VALUES (4321, 0, 0, 0, '0', '0', '0', '0', " & zeit & ", 'x', '0', '0', '0', '0')")
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Diagramme.PerformClick()
         Dim strom = Function() f.Diagramme11.Chart1.Series("I-1").Points.Select(Function(p) p.YValues(0)).ToList()
         Klicken(f.Diagramme11.A_2)
@@ -252,7 +252,7 @@ Public Class Weitere_Tests
     Public Sub Suchen_sammelt_die_Auftraege_der_Logs()
         Dim db = Neue_Datenbank()
         Sql(db, "INSERT INTO Log2 (Auftrag1, Auftrag3) VALUES ('FA-1', 'FA-2'), ('FA-1', '')")
-        Dim f = Starten_und_bestaetigen(db)
+        Dim f = Starten(db)
         f.TSI_Diagramme.PerformClick()
         f.Diagramme11.TextBox1.Text = "FA-1"
         CType(f.Diagramme11.Controls.Find("Button1", True).Single(), Button).PerformClick()
