@@ -39,7 +39,6 @@ Partial Public Class Prozsseditor
                 End If
 
 
-                TB_Startzeitvorwahl.Text = ""
                 ' The Select Case on anzahl_datensaetze below reads the count after this
                 ' synchronous event. The event must therefore run before the commands are built.
                 db_command = "select count (*) from Prozesseditor where Bezeichnung = '" & Sql_Text(TB_Stromplan.Text) & "'"

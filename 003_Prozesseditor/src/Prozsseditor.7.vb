@@ -7,7 +7,8 @@ Partial Public Class Prozsseditor
         Try
             ' The table is kept so the negative data stays reachable after binding.
             datatable_negativ = pe_mydate
-            DataGridView1.DataSource = pe_mydate
+            ' Kopie binden: Mono zeichnet das Grid nach Clear/Fill derselben Tabelle nicht neu
+            DataGridView1.DataSource = pe_mydate.Copy()
         Catch ex As Exception
             MessageBox.Show(New StackTrace(ex, True).ToString & vbNewLine & "Fehler-Message:" & ex.Message)
         End Try
@@ -35,7 +36,8 @@ Partial Public Class Prozsseditor
 
         Try
             datatable_positiv = pe_mydate
-            DataGridView2.DataSource = pe_mydate
+            ' Kopie binden: Mono zeichnet das Grid nach Clear/Fill derselben Tabelle nicht neu
+            DataGridView2.DataSource = pe_mydate.Copy()
         Catch ex As Exception
             MessageBox.Show(New StackTrace(ex, True).ToString & vbNewLine & "Fehler-Message:" & ex.Message)
         End Try

@@ -469,6 +469,8 @@ Partial Class Prozsseditor
 
             DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             initialwert_setzen = 1
+            ' der Umschaltklick unten öffnet so immer den Designer des neuen Modus
+            status_prozess_anzeige = 0
             If RB_negativ.Checked = True Then
                 DataGridView1.Visible = True
                 DataGridView2.Visible = False

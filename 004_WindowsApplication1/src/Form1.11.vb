@@ -35,7 +35,7 @@ Partial Public Class Form1
             If unitzähler = 0 Then
                 ' The box is queued on the UI thread's synchronization context, so the handler
                 ' does not wait for it and goes straight on to the jump below.
-                Task.Factory.StartNew(Sub() MessageBox.Show(messageboxtext(30)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
+                Task.Factory.StartNew(Sub() MessageBox.Show(messageboxtext(36)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
                 GoTo Positivprogramm
             End If
 
@@ -286,7 +286,7 @@ Partial Public Class Form1
                                     Dim schritt As Integer = z + 1
                                     ' The step is copied into its own variable so the queued box
                                     ' shows it 1-based: z = 0 is reported as step 1.
-                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, labels(9), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
+                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, messageboxtext(39), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
                                     GoTo Positivprogramm
                                 End If
 
@@ -300,7 +300,7 @@ Partial Public Class Form1
                                 ' untouched.
                                 If startstrom_datentransfer(z) > grenzstrom_max_negativ Or endstrom_datentransfer(z) > grenzstrom_max_negativ Then
                                     Dim schritt As Integer = z + 1
-                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, labels(9), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
+                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, messageboxtext(15), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
                                     GoTo Positivprogramm
                                 End If
 
@@ -309,7 +309,7 @@ Partial Public Class Form1
                             ' This check runs in both modes against grenzstrom_min_negativ.
                             If strom_spannung_datensatz(z) > grenzstrom_min_negativ Then
                                 Dim schritt As Integer = z + 1
-                                Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, labels(12), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
+                                Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, messageboxtext(15), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
                                 GoTo Positivprogramm
                             End If
 
@@ -320,7 +320,7 @@ Partial Public Class Form1
                                 ' over the limit is always reported as step 1.
                                 If einzelschutzpotenzial > grenzstrom_max_negativ Or endstrom_datentransfer(z) > grenzstrom_max_negativ Then
                                     Dim schritt As Integer = z + 1
-                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, labels(11), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
+                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, messageboxtext(20), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
                                     GoTo Positivprogramm
                                 End If
 
@@ -330,7 +330,7 @@ Partial Public Class Form1
 
                                 If einzelschutzpotenzial > grenzstrom_min_negativ Or endstrom_datentransfer(z) > grenzstrom_min_negativ Then
                                     Dim schritt As Integer = z + 1
-                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, labels(10), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
+                                    Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, messageboxtext(20), typnummer(i) & "*" & schritt)), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
                                     GoTo Positivprogramm
                                 End If
 
@@ -465,7 +465,7 @@ Partial Public Class Form1
                                 cc_comports(i).daten_set(1, 2, z) = zeit
 
                                 'Strom spannungsumschaltfür kabale  
-                                cc_comports(i).daten_set(0, 3, z) = strom_spannung_datensatz(z)
+                                cc_comports(i).daten_set(1, 3, z) = strom_spannung_datensatz(z)
                                 cc_comports(i).daten_uebertragen(1) = 1
                                 If Prozsseditor2.RB_negativ.Checked Then
                                     cc_comports(i).ksqproductionart = 0
@@ -525,7 +525,7 @@ Partial Public Class Form1
                                 cc_comports(i).daten_set(2, 2, z) = zeit
 
                                 'Strom spannungsumschaltfür kabale  
-                                cc_comports(i).daten_set(0, 3, z) = strom_spannung_datensatz(z)
+                                cc_comports(i).daten_set(2, 3, z) = strom_spannung_datensatz(z)
 
                                 cc_comports(i).daten_uebertragen(2) = 1
 
@@ -588,7 +588,7 @@ Partial Public Class Form1
                                 cc_comports(i).daten_set(3, 2, z) = zeit
 
                                 'Strom spannungsumschaltfür kabale  
-                                cc_comports(i).daten_set(0, 3, z) = strom_spannung_datensatz(z)
+                                cc_comports(i).daten_set(3, 3, z) = strom_spannung_datensatz(z)
 
                                 cc_comports(i).daten_uebertragen(3) = 1
 
@@ -1113,14 +1113,15 @@ Positivprogramm:
 
 
                         'grenzimitierung
-                        Dim Grenzwerte_strom() As String = {positiv_Schutzpotenzial_1, positiv_Vornickel_Stromdichte, positiv_Vornickel_Schutzpotenzial, positiv_Belegen_Stromdichte(0), positiv_Belegen_Stromdichte(1), positiv_Belegen_Stromdichte(2), positiv_Belegen_Stromdichte(3), positiv_Belegen_Schutzpotenzial(0), positiv_Belegen_Schutzpotenzial(1), positiv_Belegen_Schutzpotenzial(2), positiv_Belegen_Schutzpotenzial(3), positiv_Einbetten_Stromdichte, positiv_Einbetten_Schutzpotenzial}
+                        Dim Grenzwerte_strom() As String = {positiv_Schutzpotenzial_1, positiv_Vornickel_Stromdichte, positiv_Vornickel_Schutzpotenzial, positiv_Belegen_Stromdichte(0), positiv_Belegen_Schutzpotenzial(0), positiv_Belegen_Stromdichte(1), positiv_Belegen_Schutzpotenzial(1), positiv_Belegen_Stromdichte(2), positiv_Belegen_Schutzpotenzial(2), positiv_Belegen_Stromdichte(3), positiv_Belegen_Schutzpotenzial(3), positiv_Einbetten_Stromdichte, positiv_Einbetten_Schutzpotenzial}
                         ' All 13 area-scaled current and protection values must stay at or below
-                        ' the type's limit. The message reports the 1-based position in this list,
-                        ' not a process step.
+                        ' the type's limit. The list is in the order of messageboxtext(23) to (35),
+                        ' so the message names the value; it reports its 1-based position in this
+                        ' list, not a process step.
                         For z As Integer = 0 To Grenzwerte_strom.Length - 1
 
                             If CSng(Grenzwerte_strom(z)) > grenzstrom_positiv Then
-                                Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, labels(8), typnummer(i) & "*" & (z + 1))), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
+                                Task.Factory.StartNew(Sub() MessageBox.Show(ReplaceInLabels(1220, messageboxtext(23 + z) & vbCrLf & messageboxtext(15), typnummer(i) & "*" & (z + 1))), Task.Factory.CancellationToken, TaskCreationOptions.None, TaskScheduler.FromCurrentSynchronizationContext)
                                 Exit Sub
                             End If
 

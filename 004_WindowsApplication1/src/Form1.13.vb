@@ -261,7 +261,7 @@ Partial Public Class Form1
                     steps(k).Label2.Text = "Bearbeitungszeit"
                     steps(k).Label3.Text = "Adm² Ende"
                     ' This function also changes layout, not only text. The maximum-current box is
-                    ' hidden in current-density mode and shown in voltage mode. It gets a caption
+                    ' hidden in current-density mode and shown in voltage mode. Its label gets a caption
                     ' only in voltage mode.
                     steps(k).TB_Strom_maximum.Visible = False
 
@@ -273,7 +273,7 @@ Partial Public Class Form1
                     steps(k).Label2.Text = "Bearbeitungszeit"
                     steps(k).Label3.Text = "Volt Ende"
                     steps(k).TB_Strom_maximum.Visible = True
-                    steps(k).TB_Strom_maximum.Text = "Stromlimit"
+                    steps(k).L_Strom_maximum.Text = "Stromlimit"
                 End If
             Next
 
@@ -729,7 +729,7 @@ Partial Public Class Form1
                     steps(k).Label2.Text = "Duration"
                     steps(k).Label3.Text = "Volt End"
                     steps(k).TB_Strom_maximum.Visible = True
-                    steps(k).TB_Strom_maximum.Text = "Current Limit"
+                    steps(k).L_Strom_maximum.Text = "Current Limit"
 
                 End If
             Next
