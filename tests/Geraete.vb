@@ -28,9 +28,58 @@ Public Module Geraete
     ''' </summary>
     Public Function KSQ(n As Integer, seriennummer As Integer, typ As Integer) As String
         Dim port = Leitung(n, "/tmp/ksq" & n)
-        Attrappe("ksq/bin/Debug/net48/ksq_stub.exe", "/tmp/ksq" & n & " " & seriennummer & " " & typ)
+        KSQ_Attrappe = Attrappe("ksq/bin/Debug/net48/ksq_stub.exe", "/tmp/ksq" & n & " " & seriennummer & " " & typ)
         Return port
     End Function
+
+    ''' <summary>
+    ''' Die zuletzt von KSQ gestartete Attrappe (ihre Leitung bleibt, wenn sie beendet wird).
+    ''' </summary>
+    Public KSQ_Attrappe As Process
+
+    ''' <summary>
+    ''' Verbindet Cc_comport1 auf "Com-Verbindungen" mit einer KSQ-Attrappe an /dev/ttyUSB(n), wie
+    ''' ein Bediener es tut, wartet auf ihre erste Antwort und zeigt wieder den Status.
+    ''' </summary>
+    Public Function Einheit(f As WindowsApplication1.Form1, n As Integer, seriennummer As Integer, typ As Integer, Optional name As String = "") As comport3.cc_comport
+        f.Timer1.Interval = 200
+        f.Timer_GUI.Interval = 200
+        f.TSI_Com.PerformClick()
+        f.Cc_comport1.CB_Comports.Text = KSQ(n, seriennummer, typ)
+        f.Cc_comport1.TextBox2.Text = name
+        f.Cc_comport1.Start.PerformClick()
+        Warten_auf(Function() Feld(f.Cc_comport1, 1) = typ.ToString)
+        Warten(1000)
+        f.TSI_Status.PerformClick()
+        Return f.Cc_comport1
+    End Function
+
+    ''' <summary>
+    ''' Feld n (0 bis 83) der letzten Antwort der Einheit an einem cc_comport.
+    ''' </summary>
+    Public Function Feld(port As comport3.cc_comport, n As Integer) As String
+        Return port.daten.Split("&"c).ElementAtOrDefault(n)
+    End Function
+
+    ''' <summary>
+    ''' Lädt ein 3-Schritt-Programm (Auftrag FA4711, 500 mA im ersten Schritt) auf Kanal 1, wie
+    ''' Form1.Daten_senden es füllt: hinter der Lizenzprüfung, daher direkt an cc_comport.
+    ''' </summary>
+    Public Sub Programm_laden(cc As comport3.cc_comport)
+        cc.daten_uebertragen(0) = 1
+        cc.flaeche(0) = 1000
+        cc.programm_name = "PLAN_A    "
+        cc.Auftrag_name = "FA4711    "
+        For z = 0 To 2
+            cc.daten_set(0, 0, z) = 500 * (z + 1)
+            cc.daten_set(0, 1, z) = 500 * (z + 1)
+            cc.daten_set(0, 2, z) = 20 * (z + 1)
+            cc.daten_set(0, 3, z) = 7500
+        Next
+        cc.daten_senden_negativ()
+        Warten_auf(Function() Feld(cc, 38) = "4")
+        Warten(1000)
+    End Sub
 
     Public Sub Stoppen()
         For Each p In Prozesse

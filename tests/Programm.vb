@@ -66,6 +66,17 @@ Public Module Programm
     End Sub
 
     ''' <summary>
+    ''' Wartet, bis die Bedingung gilt, höchstens sekunden lang; gibt sie zurück.
+    ''' </summary>
+    Public Function Warten_auf(bedingung As Func(Of Boolean), Optional sekunden As Integer = 20) As Boolean
+        Dim ende As Date = Now.AddSeconds(sekunden)
+        While Not bedingung() AndAlso Now < ende
+            Warten(100)
+        End While
+        Return bedingung()
+    End Function
+
+    ''' <summary>
     ''' Pfad, mit dem der Timer den nächsten Datei-Dialog beantwortet; Nothing bricht ihn ab.
     ''' </summary>
     Public Datei As String

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Prozesseditor
 
 ''' <summary>
@@ -67,66 +66,4 @@ Public Module Prozesseditor_Hilfen
         Warten(200)
     End Sub
 
-    ''' <summary>
-    ''' Verbindet Cc_comport1 auf "Com-Verbindungen" mit einer KSQ-Attrappe an /dev/ttyUSB(n) und
-    ''' wartet auf ihre erste Antwort.
-    ''' </summary>
-    Public Function Einheit(f As WindowsApplication1.Form1, n As Integer, seriennummer As Integer, typ As Integer) As comport3.cc_comport
-        f.Timer1.Interval = 200
-        f.Timer_GUI.Interval = 200
-        f.TSI_Com.PerformClick()
-        f.Cc_comport1.CB_Comports.Text = KSQ(n, seriennummer, typ)
-        f.Cc_comport1.Start.PerformClick()
-        Bis(Function() Feld(f.Cc_comport1, 1) = typ.ToString)
-        Return f.Cc_comport1
-    End Function
-
-    ''' <summary>
-    ''' Feld n (0 bis 83) der letzten Antwort der Einheit an einem cc_comport.
-    ''' </summary>
-    Public Function Feld(port As comport3.cc_comport, n As Integer) As String
-        Return port.daten.Split("&"c).ElementAtOrDefault(n)
-    End Function
-
-    ''' <summary>
-    ''' Wartet, bis die Bedingung gilt, höchstens sekunden lang.
-    ''' </summary>
-    Public Function Bis(bedingung As Func(Of Boolean), Optional sekunden As Integer = 10) As Boolean
-        Dim ende As Date = Now.AddSeconds(sekunden)
-        While Not bedingung() AndAlso Now < ende
-            Warten(100)
-        End While
-        Return bedingung()
-    End Function
-
-    ''' <summary>
-    ''' Führt aktion aus und beantwortet dabei Rückfragen mit Ja bzw. OK (der Meldungs-Timer aus
-    ''' Programm.vb schließt sie sonst ohne Knopf). Die Texte kommen wie dort in Meldungen.
-    ''' </summary>
-    Public Sub Mit_Ja(aktion As Action)
-        Dim meldungs_timer As Timer = CType(GetType(Programm).GetProperty("Meldungs_Timer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
-        meldungs_timer.Stop()
-        Ja_Timer.Start()
-        Try
-            aktion()
-            Warten(300)
-        Finally
-            Ja_Timer.Stop()
-            meldungs_timer.Start()
-        End Try
-    End Sub
-
-    Private WithEvents Ja_Timer As New Timer With {.Interval = 50}
-
-    Private Sub Ja_antworten() Handles Ja_Timer.Tick
-        For Each fenster As Form In Application.OpenForms.Cast(Of Form).ToList()
-            Dim text As FieldInfo = fenster.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If text IsNot Nothing AndAlso fenster.Visible Then
-                Meldungen.Add(CStr(text.GetValue(fenster)))
-                Dim knoepfe = CType(fenster.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fenster), Button()).Where(Function(b) b IsNot Nothing)
-                Dim knopf As Button = If(knoepfe.FirstOrDefault(Function(b) b.Text = "Yes"), knoepfe.First())
-                knopf.PerformClick()
-            End If
-        Next
-    End Sub
 End Module

@@ -168,7 +168,7 @@ Public Class Prozesseditor_Tests
         Dim pe = Editor(Starten(db))
         Modus(pe.RB_negativ)
         pe.DataGridView1.Rows(1).Selected = True
-        Mit_Ja(Sub() pe.Button3.PerformClick())
+        pe.Button3.PerformClick()
         Assert.That(Meldungen, Has.Some.Contains("Minus2"))
         Assert.That(Sql(db, "SELECT group_concat(Bezeichnung) FROM Prozesseditor"), [Is].EqualTo("Minus1"))
         Assert.That(pe.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow), [Is].EqualTo(1))
@@ -230,7 +230,7 @@ Public Class Prozesseditor_Tests
         Eingeben(pe.TB_flaeche_in_dm2_vorgabe, "2")
         Eingeben(pe.TB_Fertigungsauftrag, "FA1")
         pe.Unit1.K1.Checked = True
-        Mit_Ja(Sub() pe.B_senden.PerformClick())
+        pe.B_senden.PerformClick()
         Assert.That(Meldungen, Has.Some.StartsWith("!! Der Prozess wird mit Vorwahlzeit begonnen"))
         Assert.That(f.Cc_comport1.startzeit(0), [Is].EqualTo(900))
         Assert.That(f.Cc_comport1.flaeche(0), [Is].EqualTo(2000))
@@ -267,7 +267,7 @@ Public Class Prozesseditor_Tests
         Assert.That(c.programm_name, [Is].EqualTo("Kupfer1   "))
 
         c.daten_senden_negativ()
-        Assert.That(Bis(Function() Feld(c, 38) = "4" And Feld(c, 39) = "4"), c.daten)
+        Assert.That(Warten_auf(Function() Feld(c, 38) = "4" And Feld(c, 39) = "4"), c.daten)
         Assert.That(Feld(c, 30) & "|" & Feld(c, 34) & "|" & Feld(c, 46), [Is].EqualTo("Kupfer1   |FA1       |2000"))
     End Sub
 
@@ -353,14 +353,14 @@ Public Class Prozesseditor_Tests
         Assert.That(c.positiv_Vornickel_Stromdichte & "|" & c.positiv_Belegen_Stromdichte(0) & "|" & c.positiv_Belegen_Seiten, [Is].EqualTo("00000001000|0000002000|1"))
 
         c.daten_senden_positiv("Prozesseditor")
-        Assert.That(Bis(Function() Feld(c, 38) = "4"), c.daten)
+        Assert.That(Warten_auf(Function() Feld(c, 38) = "4"), c.daten)
         Warten(500)
         pe.Unit1.B_GO_1.PerformClick()
-        Assert.That(Bis(Function() Feld(c, 42) = "320"), c.daten)
+        Assert.That(Warten_auf(Function() Feld(c, 42) = "320"), c.daten)
         Warten(500)
         pe.Unit1.B_Anpassen_1.Visible = True
         pe.Unit1.B_Anpassen_1.Enabled = True
-        Mit_Ja(Sub() pe.Unit1.B_Anpassen_1.PerformClick())
+        pe.Unit1.B_Anpassen_1.PerformClick()
         Assert.That(Meldungen, Has.Some.StartsWith("Produktionsprogramm in aktivem Betrieb. Soll das Produktionsprogramm am Gerät geändert werden?"))
         Assert.That(pe.Programm_anpassen_modus, [Is].EqualTo(2))
         Assert.That(pe.KSQpositiv_panel.Visible And Not pe.KSQ_p_GB_Vornickel.Enabled And Not pe.KSQ_p_GB_Belegen.Enabled)
@@ -377,11 +377,11 @@ Public Class Prozesseditor_Tests
     Public Sub Programm_Fertigungsauftrag_schaltet_die_Uebersicht_um()
         Dim f = Starten(db)
         Dim pe = Editor(f)
-        Assert.That(Bis(Function() f.Einzeluebersicht1.Label11.Text = "Programm"))
+        Assert.That(Warten_auf(Function() f.Einzeluebersicht1.Label11.Text = "Programm"))
         pe.Button5.PerformClick()
-        Assert.That(Bis(Function() f.Einzeluebersicht1.Label11.Text = "Fertigungsauftrag" And f.Einzeluebersicht1.Label7.Text = "Restzeit"))
+        Assert.That(Warten_auf(Function() f.Einzeluebersicht1.Label11.Text = "Fertigungsauftrag" And f.Einzeluebersicht1.Label7.Text = "Restzeit"))
         pe.Button5.PerformClick()
-        Assert.That(Bis(Function() f.Einzeluebersicht1.Label11.Text = "Programm" And f.Einzeluebersicht1.Label7.Text = "Schritt"))
+        Assert.That(Warten_auf(Function() f.Einzeluebersicht1.Label11.Text = "Programm" And f.Einzeluebersicht1.Label7.Text = "Schritt"))
     End Sub
 
     ' Sprache: Beschriftungen des Editors deutsch und englisch; das Stromlimit bleibt ein Wert

@@ -127,7 +127,7 @@ Public Class Weitere_Tests
         Sql(db, "UPDATE comport_config SET `4` = '" & IO.Path.Combine(ordner, "auto.csv") & "', Field15 = '1' WHERE Element = 'Dateilink'")
         Dim f = Starten(db)
         Assert.That(f.Imort_export1.CB_autoexport.Checked, [Is].True)
-        Unit_mit_Programm(f, 38)
+        Programm_laden(Einheit(f, 38, 12345, 1210))
         f.Timer2.Interval = 300
         Assert.That(Warten_auf(Function() CLng(Sql(db, "SELECT count(*) FROM Log0 WHERE Auftrag1 = 'FA4711    '")) > 0), [Is].True)
         Klicken(f.Prozsseditor2.Unit1.Controls.Find("B_loeschen1", True).Single())
@@ -155,7 +155,9 @@ Public Class Weitere_Tests
         Dim db = Neue_Datenbank()
         Sql(db, "UPDATE PRE SET Prozessname = 'Nickel', Bezeichnung_Substanz = 'Glanz;Netzmittel;;', Intervall_Substanz = '100;200;;', Vorgabemenge_Substanz = '50;60;;', Zuordnung_Units = ';1" & String.Concat(Enumerable.Repeat(";0", 23)) & "' WHERE Badposition = 2")
         Dim f = Starten(db)
-        Unit_mit_Programm(f, 39).prozess_starten(0)
+        Dim cc = Einheit(f, 39, 12345, 1210)
+        Programm_laden(cc)
+        cc.prozess_starten(0)
         f.TSI_Raltedor_PRE.PerformClick()
         f.NUD_PRE_Position.Value = 2
         Assert.That({f.TB_PRE_Prozessname.Text, f.TB_PRE_Dosage2.Text, f.TB_PRE_Intervall_soll_2.Text, f.TB_PRE_Menge_soll_1.Text}, [Is].EqualTo({"Nickel", "Netzmittel", "200", "50"}))
