@@ -796,8 +796,9 @@ weiter:
 
 
 
-                    ' In field 2, 9 deletes, 8 loads and 10 switches to page 1. Field 6 sets the
-                    ' page directly and, being checked last, wins over fields 1 and 2.
+                    ' In field 2, 9 deletes, 8 loads, 2 sends the editor's program with its Istmenge
+                    ' and 10 switches to page 1. Field 6 sets the page directly and, being checked
+                    ' last, wins over fields 1 and 2.
                     If HMI_Interaktion(2) = "9" Then
                         deletebutton_ausgelöst_einheit(geraeteadresse, kanaladresse) = 1
                         RaiseEvent deletebutton_gedrueckt(Me.Name.ToString, geraeteadresse, kanaladresse)
@@ -815,6 +816,7 @@ weiter:
 
                     End If
                     If HMI_Interaktion(2) = "2" Then
+                        RaiseEvent Daten_senden_button(Me.Name.ToString, geraeteadresse, kanaladresse, Val(HMI_PE_istmenge))
                     End If
 
                     If HMI_Interaktion(6) = "2" Then

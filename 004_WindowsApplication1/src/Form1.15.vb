@@ -385,11 +385,6 @@ Partial Public Class Form1
                 Display_Com_Port3.HMI_step_aktuell_nummer(k, i) = Step_aktuell(k + 5, i)
                 Display_Com_Port4.HMI_step_aktuell_nummer(k, i) = Step_aktuell(k + 5, i)
 
-                Display_Com_Port1.HMI_Flaeche(k, i) = kanalzustand(k, i)
-                Display_Com_Port2.HMI_Flaeche(k, i) = kanalzustand(k, i)
-                Display_Com_Port3.HMI_Flaeche(k, i) = kanalzustand(k, i)
-                Display_Com_Port4.HMI_Flaeche(k, i) = kanalzustand(k, i)
-
                 Display_Com_Port1.HMI_externe_Steuerung(k, i) = Externe_Steuerung(i)
                 Display_Com_Port2.HMI_externe_Steuerung(k, i) = Externe_Steuerung(i)
                 Display_Com_Port3.HMI_externe_Steuerung(k, i) = Externe_Steuerung(i)

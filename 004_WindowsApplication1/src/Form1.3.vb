@@ -67,8 +67,12 @@ Partial Public Class Form1
         Catch ex As Exception
             MessageBox.Show(New StackTrace(ex, True).ToString() & vbCrLf & "-Start-" & ex.Message)
         End Try
+        'Fenstergriff gleich anlegen: der Sendethread eines Terminals erreicht dessen Steuerelemente
+        'über Invoke, auch solange die HMI-Liste nie angezeigt war (Mono führt Invoke ohne Griff im
+        'aufrufenden Thread aus, der Sende-Timer hängt dann an diesem Thread und steht)
         For Each terminal In Terminals
             terminal.formload_aktiv = 0
+            Dim griff As IntPtr = terminal.Handle
         Next
 
         Prozsseditor2.load()

@@ -1,0 +1,116 @@
+''' <summary>
+''' Hilfen für die HMI-Tests: Panel-Attrappe (stubs/hmi) an /dev/ttyUSB(n), was ein Panel zeigt,
+''' Tasten drücken, gespeicherte Schnittstellen-Einstellungen, Warten auf eine Bedingung.
+''' </summary>
+Public Module HMI_Hilfen
+    Public Function Panels(n As Integer, adressen As String) As Process
+        Leitung(n, "/tmp/hmi" & n)
+        Return Attrappe("hmi/bin/Debug/net48/hmi_stub.exe", "/tmp/hmi" & n & " " & adressen)
+    End Function
+
+    ''' <summary>
+    ''' Was das Panel zeigt (/tmp/hmi(n)_(adresse).txt), als name = wert.
+    ''' </summary>
+    Public Function Anzeige(n As Integer, adresse As String) As Dictionary(Of String, String)
+        Dim werte As New Dictionary(Of String, String)
+        Try
+            For Each zeile In IO.File.ReadAllLines("/tmp/hmi" & n & "_" & adresse & ".txt")
+                If zeile.Contains("=") Then werte(zeile.Substring(0, zeile.IndexOf("="))) = zeile.Substring(zeile.IndexOf("=") + 1)
+            Next
+        Catch ex As Exception
+        End Try
+        Return werte
+    End Function
+
+    Public Sub Druecken(n As Integer, adresse As String, ParamArray tasten() As String)
+        IO.File.AppendAllLines("/tmp/hmi" & n & "_" & adresse & ".taste", tasten)
+    End Sub
+
+    Public Function Warten_bis(bedingung As Func(Of Boolean), Optional sekunden As Integer = 15) As Boolean
+        Dim ende As Date = Now.AddSeconds(sekunden)
+        Do Until bedingung()
+            If Now > ende Then Return False
+            Warten(100)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Datenbank mit den Einstellungen, wie das Programm sie speichert: Cc_comport(unit) offen an
+    ''' /dev/ttyUSB20, Display_Com_Port1 offen an /dev/ttyUSB21 mit Panel 010 am Kasten (0..23).
+    ''' </summary>
+    Public Function HMI_Datenbank(Optional kasten As Integer = 0, Optional unit As Integer = 1) As String
+        Dim db = Neue_Datenbank()
+        Sql(db, "update comport_config set Comport = '/dev/ttyUSB20', Geoeffnet = '1' where Element = 'Cc_comport" & unit & "'")
+        Dim haken As String = String.Concat(Enumerable.Range(0, 24).Select(Function(i) If(i = kasten, "1;", "0;")))
+        Sql(db, "update comport_config set Comport = '/dev/ttyUSB21', Geoeffnet = '1', ""1"" = 'Checkstate=;" & haken & "', ""2"" = 'HMI_Units=;010;" & String.Concat(Enumerable.Repeat("XXX;", 23)) & "' where Element = 'Display_Com_Port1'")
+        Return db
+    End Function
+
+    ''' <summary>
+    ''' Führt aktion aus und drückt OK in jedem Meldungsfenster, das sie öffnet. Der Meldungs_Timer
+    ''' aus Programm.vb ruht so lange: er schließt mit AcceptButton.DialogResult, das bei Monos
+    ''' Meldungsfenster None ist, also mit Abbrechen.
+    ''' </summary>
+    Public Sub Mit_OK(aktion As Action)
+        Dim meldungs_timer = CType(GetType(Programm).GetProperty("Meldungs_Timer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Timer)
+        meldungs_timer.Stop()
+        Using ok As New Timer With {.Interval = 50}
+            AddHandler ok.Tick, Sub()
+                                    For Each fenster In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                        fenster.AcceptButton.PerformClick()
+                                    Next
+                                End Sub
+            ok.Start()
+            aktion()
+        End Using
+        meldungs_timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Schließt das Programm wie Beenden, lässt aber erst den laufenden Sendezyklus von
+    ''' Display_Com_Port1 zu Ende gehen (formload_aktiv = 1 wie beim Schließen, der Zyklus schaltet
+    ''' an seinem Ende den Timer wieder ein); sonst meldet er Fehler aus den schon entsorgten Teilen.
+    ''' </summary>
+    Public Sub HMI_Beenden()
+        Dim f = Global.WindowsApplication1.My.MyProject.Forms.m_Form1
+        If f IsNot Nothing Then
+            f.Display_Com_Port1.formload_aktiv = 1
+            Warten_bis(Function() f.Display_Com_Port1.Timer_daten_senden.Enabled, 5)
+        End If
+        Beenden()
+    End Sub
+
+    Public Sub HMI_Bildschirm(f As WindowsApplication1.Form1)
+        f.TSI_Com.PerformClick()
+        f.B_Verbindungen_anzeigen.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Feld r der letzten Antwort der KSQ-Attrappe an cc (38 Status, 42 Schritt, 64 Seite von Kanal 0).
+    ''' </summary>
+    Public Function KSQ_Feld(cc As comport3.cc_comport, r As Integer) As String
+        Dim felder() As String = cc.daten.Split("&"c)
+        Return If(felder.Length = 84, felder(r), "")
+    End Function
+
+    ''' <summary>
+    ''' Lädt hinter der Lizenzprüfung ein positives Programm in Kanal 0: Schutzstrom 200 mA, je Seite
+    ''' 1500 mA für belegen s, Einbetten 500 mA für einbetten s.
+    ''' </summary>
+    Public Sub Positiv_laden(cc As comport3.cc_comport, seiten As Integer, belegen As Integer, einbetten As Integer)
+        cc.positiv_Stromplan = "PLAN7"
+        cc.positiv_Fertigungsauftrag1 = "A7"
+        cc.positiv_Belagfläche = "1500"
+        cc.positiv_Schutzpotenzial_1 = "200"
+        cc.positiv_Belegen_Seiten = seiten.ToString
+        For s = 0 To 3
+            cc.positiv_Belegen_Stromdichte(s) = "1500"
+            cc.positiv_Belegen_Vorgabezeit(s) = belegen.ToString
+        Next
+        cc.positiv_Einbetten_Stromdichte = "500"
+        cc.positiv_Einbetten_Vorgabezeit = einbetten.ToString
+        cc.daten_uebertragen(0) = 1
+        cc.daten_senden_positiv("")
+    End Sub
+End Module
