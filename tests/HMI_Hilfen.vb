@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Hilfen für die HMI-Tests: Panel-Attrappe (stubs/hmi) an /dev/ttyUSB(n), was ein Panel zeigt,
-''' Tasten drücken, gespeicherte Schnittstellen-Einstellungen, Warten auf eine Bedingung.
+''' Tasten drücken, gespeicherte Schnittstellen-Einstellungen.
 ''' </summary>
 Public Module HMI_Hilfen
     Public Function Panels(n As Integer, adressen As String) As Process
@@ -26,15 +26,6 @@ Public Module HMI_Hilfen
         IO.File.AppendAllLines("/tmp/hmi" & n & "_" & adresse & ".taste", tasten)
     End Sub
 
-    Public Function Warten_bis(bedingung As Func(Of Boolean), Optional sekunden As Integer = 15) As Boolean
-        Dim ende As Date = Now.AddSeconds(sekunden)
-        Do Until bedingung()
-            If Now > ende Then Return False
-            Warten(100)
-        Loop
-        Return True
-    End Function
-
     ''' <summary>
     ''' Datenbank mit den Einstellungen, wie das Programm sie speichert: Cc_comport(unit) offen an
     ''' /dev/ttyUSB20, Display_Com_Port1 offen an /dev/ttyUSB21 mit Panel 010 am Kasten (0..23).
@@ -48,26 +39,6 @@ Public Module HMI_Hilfen
     End Function
 
     ''' <summary>
-    ''' Führt aktion aus und drückt OK in jedem Meldungsfenster, das sie öffnet. Der Meldungs_Timer
-    ''' aus Programm.vb ruht so lange: er schließt mit AcceptButton.DialogResult, das bei Monos
-    ''' Meldungsfenster None ist, also mit Abbrechen.
-    ''' </summary>
-    Public Sub Mit_OK(aktion As Action)
-        Dim meldungs_timer = CType(GetType(Programm).GetProperty("Meldungs_Timer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Timer)
-        meldungs_timer.Stop()
-        Using ok As New Timer With {.Interval = 50}
-            AddHandler ok.Tick, Sub()
-                                    For Each fenster In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                        fenster.AcceptButton.PerformClick()
-                                    Next
-                                End Sub
-            ok.Start()
-            aktion()
-        End Using
-        meldungs_timer.Start()
-    End Sub
-
-    ''' <summary>
     ''' Schließt das Programm wie Beenden, lässt aber erst den laufenden Sendezyklus von
     ''' Display_Com_Port1 zu Ende gehen (formload_aktiv = 1 wie beim Schließen, der Zyklus schaltet
     ''' an seinem Ende den Timer wieder ein); sonst meldet er Fehler aus den schon entsorgten Teilen.
@@ -76,7 +47,7 @@ Public Module HMI_Hilfen
         Dim f = Global.WindowsApplication1.My.MyProject.Forms.m_Form1
         If f IsNot Nothing Then
             f.Display_Com_Port1.formload_aktiv = 1
-            Warten_bis(Function() f.Display_Com_Port1.Timer_daten_senden.Enabled, 5)
+            Warten_auf(Function() f.Display_Com_Port1.Timer_daten_senden.Enabled, 5)
         End If
         Beenden()
     End Sub
@@ -85,14 +56,6 @@ Public Module HMI_Hilfen
         f.TSI_Com.PerformClick()
         f.B_Verbindungen_anzeigen.PerformClick()
     End Sub
-
-    ''' <summary>
-    ''' Feld r der letzten Antwort der KSQ-Attrappe an cc (38 Status, 42 Schritt, 64 Seite von Kanal 0).
-    ''' </summary>
-    Public Function KSQ_Feld(cc As comport3.cc_comport, r As Integer) As String
-        Dim felder() As String = cc.daten.Split("&"c)
-        Return If(felder.Length = 84, felder(r), "")
-    End Function
 
     ''' <summary>
     ''' Lädt hinter der Lizenzprüfung ein positives Programm in Kanal 0: Schutzstrom 200 mA, je Seite

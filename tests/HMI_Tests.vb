@@ -11,7 +11,7 @@ Public Class HMI_Tests
     End Sub
 
     Private Function Zeigt(name As String, wert As String, Optional sekunden As Integer = 20) As Boolean
-        Return Warten_bis(Function() Anzeige(21, "010").ContainsKey(name) AndAlso Anzeige(21, "010")(name) = wert, sekunden)
+        Return Warten_auf(Function() Anzeige(21, "010").ContainsKey(name) AndAlso Anzeige(21, "010")(name) = wert, sekunden)
     End Function
 
     <Test>
@@ -33,11 +33,11 @@ Public Class HMI_Tests
         f.Display_Com_Port1.CB_Comports.SelectedItem = "/dev/ttyUSB21"
         f.Display_Com_Port1.CB_Baudrate.SelectedItem = "38400"
         f.Display_Com_Port1.B_Start.PerformClick()
-        Assert.That(Warten_bis(Function() f.Display_Com_Port1.SerialPort1.IsOpen))
+        Assert.That(Warten_auf(Function() f.Display_Com_Port1.SerialPort1.IsOpen))
         HMI_Beenden()
         f = Starten(db)
         Dim d = f.Display_Com_Port1
-        Assert.That(Warten_bis(Function() d.SerialPort1.IsOpen), "nach Neustart offen")
+        Assert.That(Warten_auf(Function() d.SerialPort1.IsOpen), "nach Neustart offen")
         Assert.That({d.SerialPort1.PortName, d.SerialPort1.BaudRate.ToString, d.B_Start.Enabled.ToString}, [Is].EqualTo({"/dev/ttyUSB21", "38400", "False"}))
         HMI_Bildschirm(f)
         d.B_Stopp.PerformClick()
@@ -55,8 +55,8 @@ Public Class HMI_Tests
         Dim d = f.Display_Com_Port1
         d.B_Refresh.PerformClick()
         d.CB_Comports.SelectedItem = "/dev/ttyUSB21"
-        Mit_OK(Sub() d.B_Scann.PerformClick())
-        Assert.That(Warten_bis(Function() d.TB_Messages.Text = "Ende", 60))
+        d.B_Scann.PerformClick()
+        Assert.That(Warten_auf(Function() d.TB_Messages.Text = "Ende", 60))
         Assert.That(Sql(db, "select ""2"" from comport_config where Element = 'Display_Com_Port1'"), [Is].EqualTo("HMI_Units=;010;011;" & String.Concat(Enumerable.Repeat("XXX;", 22))))
         d.CB_Zuordnung_1_1.Checked = True
         Assert.That(d.CB_Zuordnung_1_1.Text, [Is].EqualTo("K1 = 010"))
@@ -90,7 +90,7 @@ Public Class HMI_Tests
                     [Is].EqualTo({"A7", "200mA", (1.7F).ToString & "V", "-> 310", "000:20:00", "K: 1", "YELLOW"}))
         Assert.That(f.Display_Com_Port1.HMI_Flaeche(0, 0), [Is].EqualTo("1500"))
         ' unveränderte datensätze werden nicht noch einmal gesendet
-        Assert.That(Warten_bis(Function() Anzeige(21, "010")("datensaetze").EndsWith(" 0")))
+        Assert.That(Warten_auf(Function() Anzeige(21, "010")("datensaetze").EndsWith(" 0")))
     End Sub
 
     <Test>
@@ -102,11 +102,11 @@ Public Class HMI_Tests
         Positiv_laden(f.Cc_comport1, 2, 600, 0)
         Assert.That(Zeigt("t16.txt", "-> 310"))
         Druecken(21, "010", "b2")
-        Assert.That(Warten_bis(Function() KSQ_Feld(f.Cc_comport1, 38) = "0"), "gestartet")
+        Assert.That(Warten_auf(Function() Feld(f.Cc_comport1, 38) = "0"), "gestartet")
         Druecken(21, "010", "b1")
-        Assert.That(Warten_bis(Function() KSQ_Feld(f.Cc_comport1, 64) = "2"), "Seite 2")
+        Assert.That(Warten_auf(Function() Feld(f.Cc_comport1, 64) = "2"), "Seite 2")
         Druecken(21, "010", "b0", "loeschen")
-        Assert.That(Warten_bis(Function() KSQ_Feld(f.Cc_comport1, 38) = "3"), "gelöscht")
+        Assert.That(Warten_auf(Function() Feld(f.Cc_comport1, 38) = "3"), "gelöscht")
         Assert.That(Meldungen, [Is].Empty)
     End Sub
 
@@ -117,7 +117,7 @@ Public Class HMI_Tests
         Dim f = Starten(db)
         Assert.That(Zeigt("u2.txt", "HMI010"))
         Druecken(21, "010", "b0", "laden")
-        Assert.That(Warten_bis(Function() f.Prozess_anlegen.Visible))
+        Assert.That(Warten_auf(Function() f.Prozess_anlegen.Visible))
         Assert.That(f.Prozsseditor2.ActiveControl, [Is].SameAs(f.Prozsseditor2.TB_barcode))
     End Sub
 
@@ -135,9 +135,9 @@ Public Class HMI_Tests
         f.Prozsseditor2.TB_flaeche_in_dm2_vorgabe.Text = "2"
         Druecken(21, "010", "b0")
         Assert.That(Zeigt("t21.txt", "A8"), "Seite 2 zeigt den Auftrag im Editor")
-        Assert.That(Warten_bis(Function() KSQ_Feld(f.Cc_comport2, 39) = "3"), "Kanal 2 leer")
+        Assert.That(Warten_auf(Function() Feld(f.Cc_comport2, 39) = "3"), "Kanal 2 leer")
         Druecken(21, "010", "senden")
-        Assert.That(Warten_bis(Function() Meldungen.Exists(Function(m) m.StartsWith("Keine gültige Lizenz"))))
+        Assert.That(Warten_auf(Function() Meldungen.Exists(Function(m) m.StartsWith("Keine gültige Lizenz"))))
         Dim u = f.Prozsseditor2
         Assert.That({u.Unit1.K1.Checked, u.Unit2.K1.Checked, u.Unit2.K2.Checked}, [Is].EqualTo({False, False, True}))
     End Sub
@@ -148,9 +148,9 @@ Public Class HMI_Tests
         Dim panel = Panels(21, "10")
         Dim f = Starten(db)
         Dim k1 = f.Display_Com_Port1.CB_Zuordnung_1_1
-        Assert.That(Warten_bis(Function() k1.Text = "010 TF: 0"))
+        Assert.That(Warten_auf(Function() k1.Text = "010 TF: 0"))
         panel.Kill()
-        Assert.That(Warten_bis(Function() k1.Text = "010 TF: 15"))
+        Assert.That(Warten_auf(Function() k1.Text = "010 TF: 15"))
         Assert.That(k1.BackColor, [Is].EqualTo(Drawing.Color.LightCoral))
     End Sub
 
@@ -164,15 +164,15 @@ Public Class HMI_Tests
         Positiv_laden(cc, 1, 60, 600)
         Assert.That(Zeigt("t16.txt", "320"))
         Druecken(21, "010", "b1")
-        Assert.That(Warten_bis(Function() KSQ_Feld(cc, 38) = "0"), "gestartet")
+        Assert.That(Warten_auf(Function() Feld(cc, 38) = "0"), "gestartet")
         Assert.That(Zeigt("vis b2", "1"))
         Druecken(21, "010", "b2")
-        Assert.That(Warten_bis(Function() Val(KSQ_Feld(cc, 6)) > 700), "Schritt wiederholt")
+        Assert.That(Warten_auf(Function() Val(Feld(cc, 6)) > 700), "Schritt wiederholt")
         cc.schritt_ueberspringen(0)
         cc.schritt_ueberspringen(0)
         Assert.That(Zeigt("t16.txt", "400"))
         Druecken(21, "010", "b2")
-        Assert.That(Warten_bis(Function() KSQ_Feld(cc, 38) = "2"), "Einbetten abgebrochen")
+        Assert.That(Warten_auf(Function() Feld(cc, 38) = "2"), "Einbetten abgebrochen")
     End Sub
 
     <Test>
@@ -191,7 +191,7 @@ Public Class HMI_Tests
         Dim db = Neue_Datenbank()
         Sql(db, "update comport_config set Comport = '/dev/ttyUSB29', Geoeffnet = '1' where Element = 'Display_Com_Port1'")
         Dim f = Starten(db)
-        Assert.That(Warten_bis(Function() f.Display_Com_Port1.B_Start.Enabled))
+        Assert.That(Warten_auf(Function() f.Display_Com_Port1.B_Start.Enabled))
         Assert.That(Sql(db, "select Geoeffnet from comport_config where Element = 'Display_Com_Port1'"), [Is].EqualTo("0"))
     End Sub
 End Class
