@@ -76,4 +76,15 @@ Public Class Einstellungen
         Assert.That(f.Diagramme11.Legende6.Text, [Is].EqualTo("<003h10m"))
         Assert.That(Meldungen, [Is].Empty)
     End Sub
+
+    <Test>
+    Public Sub Fehlende_Datenbank_fragt_nach_der_Datei()
+        Dim db = Neue_Datenbank()
+        Datei = db
+        Dim f = Starten(IO.Path.Combine(IO.Path.GetTempPath(), "fehlt.sqlite"))
+        Datei = Nothing
+        Assert.That(Meldungen, Has.Some.Contains("Datenbank nicht gefunden"))
+        Assert.That(f.TextBox6.Text, [Is].EqualTo("DATA source=" & db))
+        Assert.That(f.TextBox_gruen.Text, [Is].EqualTo("000h30m00s"))
+    End Sub
 End Class
