@@ -601,9 +601,6 @@ Partial Public Class Form1
 
                 End Try
 
-                ' This is written on every unit pass, for the bath position chosen on the PRE screen.
-                PRE_strom_ah_anzeigen()
-
                 'leere kanäle
                 Try
                     ' These types are handled as single-channel, so channels 2 to 4 are cleared,
@@ -632,6 +629,8 @@ Partial Public Class Form1
                 ' The charts are redrawn once per unit, which is 24 times per call.
                 diagramme_zeichnen()
             Next
+            ' Current and Ah of the bath position chosen on the PRE screen, once all units are read.
+            PRE_strom_ah_anzeigen()
         Catch ex As Exception
             ' An exception reaching here ends parsing for the remaining units of this call.
             MessageBox.Show(New StackTrace(ex, True).ToString & vbCrLf & "-/-" & ex.Message)
