@@ -74,19 +74,10 @@ Public Class CcComport_Tests
     Public Sub HOPP_ueberspringt_Seite_eines_Positivprogramms()
         Dim f = Starten()
         Dim cc = Einheit(f, 4, 45678, 1210)
-        cc.daten_uebertragen(0) = 1
-        cc.positiv_Stromplan = "PLAN_P"
-        cc.positiv_Fertigungsauftrag1 = "FA_P"
-        cc.positiv_Belegen_Seiten = "2"
-        For b = 0 To 1
-            cc.positiv_Belegen_Stromdichte(b) = "1000"
-            cc.positiv_Belegen_Vorgabezeit(b) = "100"
-            cc.positiv_Belegen_Wiederholungen(b) = "1"
-        Next
-        cc.daten_senden_positiv("Prozesseditor")
+        Positiv_laden(cc, 2, 100, 0)
         Warten(1500)
         Assert.That(cc.daten.Split("&"c)(38), [Is].EqualTo("4"))
-        Assert.That(cc.daten.Split("&"c)(30).Trim(), [Is].EqualTo("PLAN_P"))
+        Assert.That(cc.daten.Split("&"c)(30).Trim(), [Is].EqualTo("PLAN7"))
         Assert.That(cc.daten.Split("&"c)(42), [Is].EqualTo("310"))
         Assert.That(cc.daten.Split("&"c)(64), [Is].EqualTo("1"))
         Assert.That(f.Einzeluebersicht1.B_Hopp_1.Text, [Is].EqualTo(">>>"))

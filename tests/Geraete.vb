@@ -81,6 +81,26 @@ Public Module Geraete
         Warten(1000)
     End Sub
 
+    ''' <summary>
+    ''' Lädt hinter der Lizenzprüfung ein positives Programm in Kanal 0: Schutzstrom 200 mA, je Seite
+    ''' 1500 mA für belegen s, Einbetten 500 mA für einbetten s.
+    ''' </summary>
+    Public Sub Positiv_laden(cc As comport3.cc_comport, seiten As Integer, belegen As Integer, einbetten As Integer)
+        cc.positiv_Stromplan = "PLAN7"
+        cc.positiv_Fertigungsauftrag1 = "A7"
+        cc.positiv_Belagfläche = "1500"
+        cc.positiv_Schutzpotenzial_1 = "200"
+        cc.positiv_Belegen_Seiten = seiten.ToString
+        For s = 0 To 3
+            cc.positiv_Belegen_Stromdichte(s) = "1500"
+            cc.positiv_Belegen_Vorgabezeit(s) = belegen.ToString
+        Next
+        cc.positiv_Einbetten_Stromdichte = "500"
+        cc.positiv_Einbetten_Vorgabezeit = einbetten.ToString
+        cc.daten_uebertragen(0) = 1
+        cc.daten_senden_positiv("")
+    End Sub
+
     Public Sub Stoppen()
         For Each p In Prozesse
             Try
