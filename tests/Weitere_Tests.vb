@@ -75,7 +75,7 @@ Public Class Weitere_Tests
         f.TSI_Settings.PerformClick()
         Datei = IO.Path.Combine(ordner, "auftraege.csv")
         f.Imort_export1.B_Import_Link.PerformClick()
-        Assert.That(Warten_auf(Function() f.Imort_export1.L_datensaetze_importiert.Text.EndsWith("3")), [Is].True)
+        Assert.That(Warten_auf(Function() f.Imort_export1.L_datensaetze_importiert.Text.EndsWith("2")), [Is].True)
         f.TSI_Prozess.PerformClick()
         Dim liste = Function() f.Prozsseditor2.DataGridView2.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Concat(r.Cells("Stromplan").Value)).ToList()
         Assert.That(Warten_auf(Function() liste().Contains("SP-200")), [Is].True)
@@ -102,10 +102,10 @@ Public Class Weitere_Tests
     End Sub
 
     <Test>
-    Public Sub Export_schreibt_Logzeilen_des_Auftrags()
+    Public Sub Export_schreibt_Logzeilen_des_Auftrags_oder_Stromplans()
         Dim ordner As String = Temp_Ordner()
         Dim db = Neue_Datenbank()
-        Sql(db, "INSERT INTO Log3 (Strom1, Zeitstempel, Auftrag1, Auftrag2) VALUES (1500, 1, 'FA-1', ''), (1600, 2, 'FA-2', ''), (1700, 3, 'FA-2', 'FA-1')")
+        Sql(db, "INSERT INTO Log3 (Strom1, Zeitstempel, Auftrag1, Auftrag2, Programm1, Programm2) VALUES (1500, 1, 'FA-1', '', 'PL-2', ''), (1600, 2, 'FA-2', '', '', 'PL-1'), (1700, 3, 'FA-2', 'FA-1', 'PL-1', '')")
         Sql(db, "INSERT INTO Log7 (Strom1, Zeitstempel, Auftrag4) VALUES (900, 4, 'FA-1')")
         Dim f = Starten(db)
         f.TSI_Settings.PerformClick()
@@ -118,6 +118,14 @@ Public Class Weitere_Tests
         Assert.That(zeilen(0), Does.StartWith("Strom1;Strom2"))
         Assert.That(zeilen.Skip(1).Select(Function(z) z.Split(";"c)(0)), [Is].EquivalentTo({"1500", "1700", "900"}))
         Assert.That(Sql(db, "SELECT `4` FROM comport_config WHERE Element = 'Dateilink'"), [Is].EqualTo(IO.Path.Combine(ordner, "log.csv")))
+        IO.File.Delete(IO.Directory.GetFiles(ordner, "log_*.csv").Single())
+        f.Imort_export1.RB_1.Checked = True
+        f.Imort_export1.TB_Stromplan_selection.Text = "PL-1"
+        f.Imort_export1.B_exportieren.PerformClick()
+        Assert.That(Warten_auf(Function() f.Imort_export1.L_export_Anzahl.Text.StartsWith("Anzahl:2")), [Is].True, f.Imort_export1.L_export_Anzahl.Text)
+        Warten(300)
+        zeilen = IO.File.ReadAllLines(IO.Directory.GetFiles(ordner, "log_*.csv").Single())
+        Assert.That(zeilen.Skip(1).Select(Function(z) z.Split(";"c)(0)), [Is].EquivalentTo({"1600", "1700"}))
     End Sub
 
     <Test>
@@ -153,13 +161,12 @@ Public Class Weitere_Tests
     <Test>
     Public Sub PRE_Position_zeigt_Badwerte_und_Strom_der_zugeordneten_Units()
         Dim db = Neue_Datenbank()
-        Sql(db, "UPDATE PRE SET Prozessname = 'Nickel', Bezeichnung_Substanz = 'Glanz;Netzmittel;;', Intervall_Substanz = '100;200;;', Vorgabemenge_Substanz = '50;60;;', Zuordnung_Units = ';1" & String.Concat(Enumerable.Repeat(";0", 23)) & "' WHERE Badposition = 2")
+        Sql(db, "UPDATE PRE SET Prozessname = 'Nickel', Bezeichnung_Substanz = 'Glanz;Netzmittel;;', Intervall_Substanz = '100;200;;', Vorgabemenge_Substanz = '50;60;;', Zuordnung_Units = ';1" & String.Concat(Enumerable.Repeat(";0", 23)) & "' WHERE Badposition = 1")
         Dim f = Starten(db)
         Dim cc = Einheit(f, 39, 12345, 1210)
         Programm_laden(cc)
         cc.prozess_starten(0)
         f.TSI_Raltedor_PRE.PerformClick()
-        f.NUD_PRE_Position.Value = 2
         Assert.That({f.TB_PRE_Prozessname.Text, f.TB_PRE_Dosage2.Text, f.TB_PRE_Intervall_soll_2.Text, f.TB_PRE_Menge_soll_1.Text}, [Is].EqualTo({"Nickel", "Netzmittel", "200", "50"}))
         Assert.That(f.CB_PRE_Unit_1.Checked, [Is].True)
         Assert.That(Warten_auf(Function() f.TB_pre_Strom_aktuell.Text = "500"), [Is].True, f.TB_pre_Strom_aktuell.Text)

@@ -366,7 +366,7 @@ Partial Public Class Prozsseditor
                                     B_senden.Enabled = False
                                     TB_flaeche_in_dm2_vorgabe.BackColor = Color.Salmon
                                     B_senden.BackColor = Color.Salmon
-                                    DataGridView1.FirstDisplayedScrollingRowIndex = DataGridView1.CurrentCell.RowIndex
+                                    DataGridView1.FirstDisplayedScrollingRowIndex = rowindex_int - number_of_datasets + 1
                                 End If
                             Case "Scanner"
                                 TB_Fertigungsauftrag.Text = TB_barcode.Text

@@ -387,6 +387,7 @@ Partial Public Class Form1
         Catch ex As Exception
             MessageBox.Show(New Diagnostics.StackTrace(ex, True).ToString & vbNewLine & "-/-" & ex.Message)
         End Try
+        PRE_anzeige_refresh()
     End Sub
 #End Region
 

@@ -2783,7 +2783,6 @@ Partial Class Form1
         '
         Me.NUD_Speicherintervall_LOG.Location = New System.Drawing.Point(146, 104)
         Me.NUD_Speicherintervall_LOG.Maximum = New Decimal(New Integer() {86400, 0, 0, 0})
-        Me.NUD_Speicherintervall_LOG.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NUD_Speicherintervall_LOG.Name = "NUD_Speicherintervall_LOG"
         Me.NUD_Speicherintervall_LOG.Size = New System.Drawing.Size(80, 20)
         Me.NUD_Speicherintervall_LOG.Value = New Decimal(New Integer() {60, 0, 0, 0})

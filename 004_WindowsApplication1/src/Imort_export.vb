@@ -261,9 +261,9 @@ Public Class Imort_export
         End Try
 
         Invoke(sub_Progressbar, 0, 0, (anzahl_datensaetzeR - 1))
-        ' Also reached after rows failed with a message box. importiert counts every line read,
-        ' header included: a file of 101 lines shows 101 while at most 100 rows are written.
-        Invoke(sub_Importlabels, 1, anzahl_datensaetzeR, 1, 1, "")
+        ' Also reached after rows failed with a message box. importiert counts the lines read
+        ' without the header: a file of 101 lines shows 100.
+        Invoke(sub_Importlabels, 1, anzahl_datensaetzeR - 1, 1, 1, "")
 
     End Sub
 
@@ -322,10 +322,10 @@ Public Class Imort_export
                 If RB_1.Checked = True Then
                     Try
                         datatable_export_loeschen = 1
-                        RaiseEvent db_aktion("Begin; SELECT * FROM log0 where Auftrag1 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "' or Auftrag2 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "'or Auftrag3 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "'or Auftrag4 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "' ; End;", "datatable_export", EventArgs.Empty)
+                        RaiseEvent db_aktion("Begin; SELECT * FROM log0 where Programm1 = '" + sql_text(TB_Stromplan_selection.Text) + "' or Programm2 = '" + sql_text(TB_Stromplan_selection.Text) + "'or Programm3 = '" + sql_text(TB_Stromplan_selection.Text) + "'or Programm4 = '" + sql_text(TB_Stromplan_selection.Text) + "' ; End;", "datatable_export", EventArgs.Empty)
                         datatable_export_loeschen = 0
                         For i1 As Integer = 1 To 23
-                            RaiseEvent db_aktion("Begin; SELECT * FROM log" + i1.ToString + " where Auftrag1 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "' or Auftrag2 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "'or Auftrag3 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "'or Auftrag4 = '" + sql_text(TB_fertigungsauftrag_selection.Text) + "' ; End;", "datatable_export", EventArgs.Empty)
+                            RaiseEvent db_aktion("Begin; SELECT * FROM log" + i1.ToString + " where Programm1 = '" + sql_text(TB_Stromplan_selection.Text) + "' or Programm2 = '" + sql_text(TB_Stromplan_selection.Text) + "'or Programm3 = '" + sql_text(TB_Stromplan_selection.Text) + "'or Programm4 = '" + sql_text(TB_Stromplan_selection.Text) + "' ; End;", "datatable_export", EventArgs.Empty)
                         Next
                         ' DataTable_to_CSV2 reads datatable_export right after the last event
                         ' returns, so the handler has to fill it before returning. In the manual

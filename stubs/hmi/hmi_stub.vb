@@ -22,9 +22,8 @@
 '   2         end of this cycle's data: ACK.
 '   A wrong check char is answered with NAK (Chr(21)).
 '
-' Buttons: write the button name into <line>_<address>.taste, e.g. echo b2 > /tmp/hmi21_010.taste,
-'   or, with the stand-in in the foreground, type "<address> <button>" (just the button when it
-'   serves one panel). Names: b0 (to page 2), b1, b2 on page 1, each only while shown (vis);
+' Buttons: write the button name into <line>_<address>.taste, e.g. echo b2 > /tmp/hmi21_010.taste.
+'   Names: b0 (to page 2), b1, b2 on page 1, each only while shown (vis);
 '   senden, laden, loeschen, zurueck (to page 1) on page 2. The panel switches its page itself.
 ' Page: after every data telegram each panel writes what it shows to <line>_<address>.txt as
 '   name=value lines: seite (page shown), datensaetze (records in the last telegrams), then every
@@ -64,9 +63,6 @@ Module hmi_stub
         Next
         Dim leitung As New IO.FileStream(args(0), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite, 1)
         Console.WriteLine("HMI panels " & String.Join(" ", panels.Keys) & " on " & args(0))
-        Dim tastatur As New Threading.Thread(AddressOf tastatur_lesen)
-        tastatur.IsBackground = True
-        tastatur.Start()
         Dim puffer As String = ""
         Dim b(4095) As Byte
         Do
@@ -185,27 +181,6 @@ Module hmi_stub
             zeilen.Add(w.Key & "=" & w.Value)
         Next
         IO.File.WriteAllLines(p.Datei & ".txt", zeilen, latin1)
-    End Sub
-
-    Sub tastatur_lesen()
-        Do
-            Dim zeile As String = Console.ReadLine()
-            If zeile Is Nothing Then Exit Do
-            Dim teile() As String = zeile.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
-            Dim p As Panel = Nothing
-            If teile.Length = 1 And panels.Count = 1 Then
-                p = panels.Values.First()
-            ElseIf teile.Length = 2 AndAlso panels.ContainsKey(Val(teile(0)).ToString("000")) Then
-                p = panels(Val(teile(0)).ToString("000"))
-            End If
-            If p Is Nothing Then
-                Console.WriteLine("<address> <button>, buttons b0 b1 b2 senden laden loeschen zurueck")
-            Else
-                SyncLock p
-                    p.Tasten.Enqueue(teile.Last())
-                End SyncLock
-            End If
-        Loop
     End Sub
 
     Function BCC(ByVal text As String) As Integer
