@@ -18,6 +18,7 @@ Public Class CcComport_Tests
         Assert.That(f.Einzeluebersicht1.Enabled, [Is].True)
         Assert.That(f.Einzeluebersicht1.L_Typnummer.Text, [Is].EqualTo("1210"))
         Assert.That(f.Einzeluebersicht1.L_Bezeichnung.Text, [Is].EqualTo("Bad 1"))
+        Assert.That(f.Einzeluebersicht1.L_Seriennummer.Text, [Is].EqualTo("12345"))
         Assert.That(f.Unit_1.Text, Does.Contain("SN: 12345"))
         Assert.That(f.Diagramme11.A_1.Text, Does.StartWith("Bad 1"))
         Beenden()
@@ -114,6 +115,38 @@ Public Class CcComport_Tests
         Assert.That(cc.daten.Split("&"c)(23), [Is].EqualTo("0"))
         Assert.That(cc.B_maueller_Betrieb.BackColor, [Is].EqualTo(Color.LightGreen))
     End Sub
+
+    ' Mono sperrt das Hauptfenster, solange ein modales Fenster offen ist
+    <Test>
+    Public Sub Modales_Fenster_zeigt_und_loggt_keine_unverbundenen_Units()
+        Dim db = Neue_Datenbank()
+        Dim f = Starten(db)
+        Dim cc = Einheit(f, 8, 89012, 1210)
+        Dim farben = {f.Cc_comport2.Lizenz.BackColor, f.Cc_comport2.B_maueller_Betrieb.BackColor}
+        f.Timer2.Interval = 300
+        Dim fenster As New Modales_Fenster
+        Dim gesperrt, sichtbar As Boolean
+        Dim zu As New Timer With {.Interval = 1500}
+        AddHandler zu.Tick, Sub()
+                                zu.Stop()
+                                gesperrt = Not f.Enabled
+                                sichtbar = f.Einzeluebersicht2.Visible Or f.Prozsseditor2.Unit2.Visible
+                                fenster.Close()
+                            End Sub
+        zu.Start()
+        fenster.ShowDialog()
+        Warten(500)
+        Assert.That(gesperrt)
+        Assert.That(sichtbar Or f.Einzeluebersicht2.Visible, [Is].False)
+        Assert.That({f.Cc_comport2.Lizenz.BackColor, f.Cc_comport2.B_maueller_Betrieb.BackColor}, [Is].EqualTo(farben))
+        Assert.That(CInt(Sql(db, "select count(*) from Log0")), [Is].GreaterThan(0))
+        Assert.That(CInt(Sql(db, "select count(*) from Log1")), [Is].EqualTo(0))
+    End Sub
+
+    ' eigene Klasse: der Meldungs-Timer nimmt ein Fenster vom Typ Form für einen Datei-Dialog
+    Private Class Modales_Fenster
+        Inherits Form
+    End Class
 
     <Test>
     Public Sub Log_schreibt_Zeile_je_Unit_und_Lizenz_ist_rot()

@@ -11,7 +11,7 @@ Public Class Diagramme_Tests
     Public Sub Zeitraum_zeigt_Logdaten_der_Unit()
         Dim db = Neue_Datenbank()
         Dim zeit As Long = CLng((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalSeconds) - 1800
-        Sql(db, "insert into Log0 (Strom1, Strom2, Strom3, Strom4, Spannung1, Spannung2, Spannung3, Spannung4, Zeitstempel, Zeit, nn12, nn22, nn32, nn42) values (1234, 0, 0, 0, '12.5', '0', '0', '0', " & zeit & ", 'x', '0', '0', '0', '0')")
+        Sql(db, "insert into Log0 (Strom1, Strom2, Strom3, Strom4, Spannung1, Spannung2, Spannung3, Spannung4, Zeitstempel, Zeit, nn12, nn22, nn32, nn42) values (1234, 0, 0, 0, '12,5', '0', '0', '0', " & zeit & ", 'x', '0', '0', '0', '0')")
         Dim f = Starten(db)
         f.Diagramme11.CB_Diagramm_Zeitraum.SelectedIndex = 1
         Warten(200)

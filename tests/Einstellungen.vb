@@ -30,6 +30,9 @@ Public Class Einstellungen
         f.TextBox_orange.Focus()
         Warten(200)
         Assert.That(Sql(andere, "select ""1"" from comport_config where Element = 'Eingriffzeiten'"), [Is].EqualTo("000h15m00s"))
+        Beenden()
+        f = Neustart()
+        Assert.That(f.TextBox6.Text, [Is].EqualTo("DATA source=" & andere))
     End Sub
 
     <Test>
@@ -42,7 +45,7 @@ Public Class Einstellungen
         Assert.That(f.Prozsseditor2.labels(6), [Is].EqualTo("Please enter Process name!"))
         Assert.That(Global.WindowsApplication1.My.MySettings.Default.sprache, [Is].EqualTo(1))
         Beenden()
-        f = Starten(db, Global.WindowsApplication1.My.MySettings.Default.sprache)
+        f = Neustart()
         Assert.That(f.ComboBox1.SelectedIndex, [Is].EqualTo(1))
         Assert.That(f.TSI_Settings.Text, [Is].EqualTo("Settings"))
     End Sub
@@ -75,6 +78,17 @@ Public Class Einstellungen
         Assert.That(f.TextBox_rot.Text, [Is].EqualTo("003h10m05s"))
         Assert.That(f.Diagramme11.Legende6.Text, [Is].EqualTo("<003h10m"))
         Assert.That(Meldungen, [Is].Empty)
+    End Sub
+
+    <Test>
+    Public Sub Abbrechen_der_Datenbankwahl_beendet_das_Programm()
+        Dim fehlt As String = IO.Path.Combine(IO.Path.GetTempPath(), "fehlt_" & Guid.NewGuid().ToString("N") & ".sqlite")
+        Datei = Nothing
+        Dim f = Starten(fehlt)
+        Assert.That(Meldungen, Has.Exactly(1).Contains("Datenbank nicht gefunden"))
+        Assert.That(Meldungen.Count, [Is].EqualTo(1))
+        Assert.That(f.IsDisposed)
+        Assert.That(IO.File.Exists(fehlt), [Is].False)
     End Sub
 
     <Test>

@@ -48,6 +48,14 @@ Public Module Programm
         Return f
     End Function
 
+    ''' <summary>
+    ''' Startet wieder mit den Einstellungen, die das Programm gespeichert hat (von der Platte gelesen).
+    ''' </summary>
+    Public Function Neustart() As Form1
+        Global.WindowsApplication1.My.MySettings.Default.Reload()
+        Return Starten(Global.WindowsApplication1.My.MySettings.Default.Setting_Datenbanklink, Global.WindowsApplication1.My.MySettings.Default.sprache)
+    End Function
+
     Public Sub Beenden()
         If Global.WindowsApplication1.My.MyProject.Forms.m_Form1 IsNot Nothing Then
             Global.WindowsApplication1.My.MyProject.Forms.Form1.Close()

@@ -47,6 +47,9 @@ Public Class Prozesseditor_Tests
         pe.B_Prozess_anlegen_uebergeben.PerformClick()
         Warten(100)
         Assert.That(pe.Panel_Uebergeben.Visible And pe.Unit1.Visible And Not pe.Panel_negativ_Prozess.Visible)
+        For Each knopf As Control In {pe.Unit1.B_GO_4, pe.Unit1.B_HOPP_4, pe.Unit1.B_loeschen4}
+            Assert.That(knopf.Left + knopf.Width \ 2, [Is].LessThan(pe.Unit1.ClientSize.Width), knopf.Name)
+        Next
         Assert.That(pe.B_Save.Visible, [Is].False)
         pe.B_Prozess_anlegen_uebergeben.PerformClick()
         Assert.That(pe.Panel_negativ_Prozess.Visible And Not pe.Panel_Uebergeben.Visible)
@@ -64,6 +67,8 @@ Public Class Prozesseditor_Tests
         pe.B_Save.PerformClick()
         Warten(200)
         Assert.That(Sql(db, "SELECT Schritte || '|' || ""UserControl11.Strom_Start"" || '|' || ""UserControl11.Dauer"" || '|' || ""UserControl12.Strom_Ende"" || '|' || ""UserControl12.Rampe"" || '|' || KSQproductionart FROM Prozesseditor WHERE Bezeichnung = 'Kupfer1'"), [Is].EqualTo("2|1|600|3|1|2"))
+        Assert.That({pe.TB_AH_DM2.Text, pe.TB_SChichtdicke.Text}, [Is].EqualTo({"0,83", "10,25"}))
+        Assert.That(Sql(db, "SELECT AH || '|' || Schichtdicke FROM Prozesseditor"), [Is].EqualTo("0,83|10,25"))
         Assert.That(pe.DataGridView1.Rows(0).Cells("Bezeichnung").Value, [Is].EqualTo("Kupfer1"))
 
         Eingeben(pe.UserControl11.Strom_Start, "2")
@@ -95,7 +100,7 @@ Public Class Prozesseditor_Tests
         Dim pe = Editor(Starten(db))
         Modus(pe.RB_positiv)
         Positivplan(pe, "Pos1", "FA1")
-        Assert.That(Sql(db, "SELECT Fertigungsauftrag || '|' || Vornickel_Stromdichte || '|' || Vornickel_Vorgabezeit || '|' || Belegen_Vorgabezeit0 || '|' || Kunde || '|' || Importiert FROM Programm_positiv WHERE Stromplan = 'Pos1'"), [Is].EqualTo("FA1|0.5|3|600|Kunde|"))
+        Assert.That(Sql(db, "SELECT Fertigungsauftrag || '|' || Vornickel_Stromdichte || '|' || Vornickel_Vorgabezeit || '|' || Belegen_Vorgabezeit0 || '|' || Kunde || '|' || Importiert FROM Programm_positiv WHERE Stromplan = 'Pos1'"), [Is].EqualTo("FA1|0,5|3|600|Kunde|"))
         Assert.That(pe.DataGridView2.Rows(0).Cells("Stromplan").Value, [Is].EqualTo("Pos1"))
         pe.KSQ_P_TB_Kunde.Text = "Kunde2"
         pe.B_Save.PerformClick()
@@ -155,7 +160,7 @@ Public Class Prozesseditor_Tests
         pe.B_load.PerformClick()
         Warten(200)
         Assert.That(New String() {pe.TB_Stromplan.Text, pe.NuD_Anzahl_Schritte.Value.ToString, pe.TB_Schutzpotenzial.Text, pe.UserControl11.Strom_Start.Text, pe.UserControl11.Dauer.Text, pe.UserControl12.Strom_Ende.Text, pe.UserControl12.Dauer.Text, pe.UserControl12.Rampe.Checked.ToString},
-                    [Is].EqualTo(New String() {"Kupfer1", "2", "0.2", "1", "000:10:00", "3", "000:20:00", "True"}))
+                    [Is].EqualTo(New String() {"Kupfer1", "2", "0,2", "1", "000:10:00", "3", "000:20:00", "True"}))
         Dim kurve = pe.Chart1.Series(pe.labels(3)).Points
         Assert.That(kurve.Select(Function(p) p.YValues(0)).Max, [Is].EqualTo(3))
         Assert.That(kurve.Select(Function(p) p.XValue).Max, [Is].EqualTo(30))
@@ -260,7 +265,7 @@ Public Class Prozesseditor_Tests
         pe.Unit1.K2.Checked = True
         pe.B_senden.PerformClick()
         Warten(200)
-        Assert.That(Sql(db, "SELECT ""UserControl12.Strom_Ende"" FROM Prozesseditor WHERE Bezeichnung = 'Kupfer1'"), [Is].EqualTo("1.2"))
+        Assert.That(Sql(db, "SELECT ""UserControl12.Strom_Ende"" FROM Prozesseditor WHERE Bezeichnung = 'Kupfer1'"), [Is].EqualTo("1,2"))
         Assert.That(Meldungen, Has.Some.StartsWith("Keine gültige Lizenz"))
         Assert.That(New Integer() {c.flaeche(0), c.daten_set(0, 0, 0), c.daten_set(0, 1, 1), c.daten_set(0, 2, 1), c.daten_set(1, 1, 1), c.daten_set(1, 3, 0), c.daten_uebertragen(0), c.daten_uebertragen(1)},
                     [Is].EqualTo(New Integer() {2000, 2000, 2400, 1800, 2400, 7500, 1, 1}))
@@ -369,7 +374,7 @@ Public Class Prozesseditor_Tests
         pe.KSQ_P_TB_Einbetten_Strom_soll.Text = "0.6"
         pe.B_senden.PerformClick()
         Warten(200)
-        Assert.That(Sql(db, "SELECT count(*) || '|' || max(Einbetten_Stromdichte) FROM Programm_positiv WHERE Stromplan LIKE 'Pos1 %' AND Importiert = '2'"), [Is].EqualTo("1|0.6"))
+        Assert.That(Sql(db, "SELECT count(*) || '|' || max(Einbetten_Stromdichte) FROM Programm_positiv WHERE Stromplan LIKE 'Pos1 %' AND Importiert = '2'"), [Is].EqualTo("1|0,6"))
     End Sub
 
     ' S4

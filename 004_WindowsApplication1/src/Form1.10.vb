@@ -115,6 +115,7 @@ Partial Public Class Form1
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             My.Settings.Setting_Datenbanklink = OpenFileDialog1.FileName()
+            My.Settings.Save()
             ' The setting keeps the bare path. Only this copy carries the connection-string
             ' prefix.
             datenbanklink = "DATA source=" + My.Settings.Setting_Datenbanklink

@@ -638,6 +638,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub sprachauswahl() Handles ComboBox1.SelectedIndexChanged
         My.Settings.sprache = ComboBox1.SelectedIndex
+        My.Settings.Save()
         sprache_einstellen(ComboBox1.SelectedIndex)
     End Sub
 

@@ -74,7 +74,7 @@ Partial Public Class Form1
 
                 einzel_uebersicht(i).Enabled = True
                 einzel_uebersicht(i).Visible = True
-                einzel_uebersicht(i).L_Bezeichnung.Text = Seriennummer(i)
+                einzel_uebersicht(i).L_Seriennummer.Text = Seriennummer(i)
                 units(i).Visible = True
                 units(i).Enabled = True
 
@@ -106,8 +106,6 @@ Partial Public Class Form1
 
                 End Try
 
-                ' This replaces the serial number written above, so the label ends up with the
-                ' name from TextBox2.
                 einzel_uebersicht(i).L_Bezeichnung.Text = comport(i).TextBox2.Text
                 units(i).Label1.Text = comport(i).TextBox2.Text
 

@@ -35,6 +35,8 @@ Partial Public Class Form1
         If Not IO.File.Exists(My.Settings.Setting_Datenbanklink) Then
             MessageBox.Show(messageboxtext(1) & vbCrLf & messageboxtext(0))
             Button4_Click(Me, EventArgs.Empty)
+            'keine Datei gewählt: Programm beenden, bevor eine leere Datenbank entsteht
+            If Not IO.File.Exists(My.Settings.Setting_Datenbanklink) Then Me.Close() : Exit Sub
         ElseIf db_aktion("SELECT count(*) FROM comport_config", "Datenbankstruktur_pruefen", EventArgs.Empty) = "" Then
             MessageBox.Show(messageboxtext(4))
             Button4_Click(Me, EventArgs.Empty)

@@ -31,7 +31,7 @@ Partial Class cc_comport
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.Lizenz = New System.Windows.Forms.Label()
         Me.Softwareversion = New System.Windows.Forms.Label()
-        Me.Start = New System.Windows.Forms.Button()
+        Me.Start = New Start_Knopf()
         Me.Stopp = New System.Windows.Forms.Button()
         Me.B_Refresh = New System.Windows.Forms.Button()
         Me.B_maueller_Betrieb = New System.Windows.Forms.Button()
@@ -220,7 +220,7 @@ Partial Class cc_comport
     Public WithEvents TextBox2 As System.Windows.Forms.TextBox
     Public WithEvents Lizenz As System.Windows.Forms.Label
     Public WithEvents Softwareversion As System.Windows.Forms.Label
-    Public WithEvents Start As System.Windows.Forms.Button
+    Public WithEvents Start As Start_Knopf
     Public WithEvents Stopp As System.Windows.Forms.Button
     Friend WithEvents B_Refresh As System.Windows.Forms.Button
     Public WithEvents B_maueller_Betrieb As System.Windows.Forms.Button

@@ -142,6 +142,25 @@ Public Class cc_comport
     End Class
 
     ''' <summary>
+    ''' Start button whose Enabled reads its own state only. Mono disables the main form while a
+    ''' modal box is open, and every child then reads Enabled = False, which would make all units
+    ''' look connected.
+    ''' </summary>
+    Public Class Start_Knopf
+        Inherits Button
+        Dim eigener_zustand As Boolean = True
+        Public Shadows Property Enabled As Boolean
+            Get
+                Return eigener_zustand
+            End Get
+            Set(value As Boolean)
+                eigener_zustand = value
+                MyBase.Enabled = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
     ''' Sends the status request. Skipped while the port is closed or a transfer holds it.
     ''' </summary>
     Public Sub CC_comport_daten_abfragen()
