@@ -121,7 +121,7 @@ Public Class CcComport_Tests
     Public Sub Modales_Fenster_zeigt_und_loggt_keine_unverbundenen_Units()
         Dim db = Neue_Datenbank()
         Dim f = Starten(db)
-        Dim cc = Einheit(f, 8, 89012, 1210)
+        Einheit(f, 8, 89012, 1210)
         Dim farben = {f.Cc_comport2.Lizenz.BackColor, f.Cc_comport2.B_maueller_Betrieb.BackColor}
         f.Timer2.Interval = 300
         Dim fenster As New Modales_Fenster
