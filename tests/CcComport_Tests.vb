@@ -19,6 +19,9 @@ Public Class CcComport_Tests
         Assert.That(f.Einzeluebersicht1.L_Typnummer.Text, [Is].EqualTo("1210"))
         Assert.That(f.Einzeluebersicht1.L_Bezeichnung.Text, [Is].EqualTo("Bad 1"))
         Assert.That(f.Einzeluebersicht1.L_Seriennummer.Text, [Is].EqualTo("12345"))
+        'Mono zeichnet keine Beschriftung, deren Zeile nicht ganz hineinpasst
+        Dim u = f.Einzeluebersicht1
+        Assert.That({u.Label1, u.Label2, u.Label3, u.Label4, u.Label5}.Select(Function(l) l.Height), [Is].All.AtLeast(u.Label1.Font.Height))
         Assert.That(f.Unit_1.Text, Does.Contain("SN: 12345"))
         Assert.That(f.Diagramme11.A_1.Text, Does.StartWith("Bad 1"))
         Beenden()

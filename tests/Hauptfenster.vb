@@ -22,6 +22,20 @@ Public Class Hauptfenster
     End Sub
 
     <Test>
+    Public Sub Com_Liste_rollt_bis_zur_Unit_24()
+        Dim f = Starten()
+        f.TSI_Prozess.PerformClick()
+        f.TSI_Com.PerformClick()
+        Warten(100)
+        Dim liste = f.Com_Verbindungen
+        Assert.That(liste.HorizontalScroll.Visible)
+        liste.HorizontalScroll.Value = liste.HorizontalScroll.Maximum - liste.HorizontalScroll.LargeChange + 1
+        Warten(100)
+        Dim knopf = f.Cc_comport24.Start
+        Assert.That(liste.ClientRectangle.Contains(New Rectangle(liste.PointToClient(knopf.PointToScreen(Point.Empty)), knopf.Size)))
+    End Sub
+
+    <Test>
     Public Sub Schliessen_sperrt_weitere_Schreibzugriffe_der_Bausteine()
         Dim f = Starten()
         Assert.That(f.Display_Com_Port1.formload_aktiv, [Is].EqualTo(0))

@@ -82,7 +82,7 @@ Partial Class Einzeluebersicht
         Me.Label1.Location = New System.Drawing.Point(0, 51)
         Me.Label1.Margin = New System.Windows.Forms.Padding(0)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(25, 12)
+        Me.Label1.Size = New System.Drawing.Size(25, 13)
         Me.Label1.TabIndex = 8
         Me.Label1.Text = "K1"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -129,7 +129,7 @@ Partial Class Einzeluebersicht
         Me.Label2.Location = New System.Drawing.Point(0, 80)
         Me.Label2.Margin = New System.Windows.Forms.Padding(0)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(25, 12)
+        Me.Label2.Size = New System.Drawing.Size(25, 13)
         Me.Label2.TabIndex = 13
         Me.Label2.Text = "K2"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -140,7 +140,7 @@ Partial Class Einzeluebersicht
         Me.Label3.Location = New System.Drawing.Point(0, 109)
         Me.Label3.Margin = New System.Windows.Forms.Padding(0)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(25, 12)
+        Me.Label3.Size = New System.Drawing.Size(25, 13)
         Me.Label3.TabIndex = 14
         Me.Label3.Text = "K3"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -151,7 +151,7 @@ Partial Class Einzeluebersicht
         Me.Label4.Location = New System.Drawing.Point(0, 139)
         Me.Label4.Margin = New System.Windows.Forms.Padding(0)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(25, 12)
+        Me.Label4.Size = New System.Drawing.Size(25, 13)
         Me.Label4.TabIndex = 15
         Me.Label4.Text = "K4"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -234,7 +234,7 @@ Partial Class Einzeluebersicht
         Me.Label5.Location = New System.Drawing.Point(26, 35)
         Me.Label5.Margin = New System.Windows.Forms.Padding(0)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(53, 12)
+        Me.Label5.Size = New System.Drawing.Size(53, 13)
         Me.Label5.TabIndex = 24
         Me.Label5.Text = "I"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

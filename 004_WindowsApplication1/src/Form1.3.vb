@@ -97,6 +97,12 @@ Partial Public Class Form1
         Next
 
         Diagramme11.CB_Diagramm_Zeitraum.SelectedIndex = 0
+        'Bildlaufleiste der Com-Liste jetzt berechnen: Mono tut das nur mit Fenstergriff (erst der
+        'des Panels, sonst hängt die Liste außerhalb des Fensters), und die Menüumschaltung hält
+        'das Layout der Liste danach angehalten
+        Dim com_griff As IntPtr = Verbindungen_Panel.Handle
+        com_griff = Com_Verbindungen.Handle
+        Com_Verbindungen.PerformLayout()
         RALTEDORPREToolStripMenuItem_Click(TSI_Status, EventArgs.Empty)
         Timer1.Enabled = True
         Timer2.Enabled = True
