@@ -39,6 +39,15 @@ Public Module HMI_Hilfen
     End Function
 
     ''' <summary>
+    ''' Startet das Programm auf db mit der KSQ-Attrappe an /dev/ttyUSB20 und Panel 010 an /dev/ttyUSB21.
+    ''' </summary>
+    Public Function HMI_starten(db As String) As WindowsApplication1.Form1
+        KSQ(20, 12345, 1210)
+        Panels(21, "10")
+        Return Starten(db)
+    End Function
+
+    ''' <summary>
     ''' Schließt das Programm wie Beenden, lässt aber erst den laufenden Sendezyklus von
     ''' Display_Com_Port1 zu Ende gehen (formload_aktiv = 1 wie beim Schließen, der Zyklus schaltet
     ''' an seinem Ende den Timer wieder ein); sonst meldet er Fehler aus den schon entsorgten Teilen.

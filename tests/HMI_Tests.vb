@@ -79,10 +79,7 @@ Public Class HMI_Tests
 
     <Test>
     Public Sub H5_Panel_zeigt_die_Daten_seines_Kanals()
-        Dim db = HMI_Datenbank()
-        KSQ(20, 12345, 1210)
-        Panels(21, "10")
-        Dim f = Starten(db)
+        Dim f = HMI_starten(HMI_Datenbank())
         Positiv_laden(f.Cc_comport1, 2, 600, 0)
         Assert.That(Zeigt("t12.txt", "PLAN7"), "Plan")
         Dim a = Anzeige(21, "010")
@@ -95,10 +92,7 @@ Public Class HMI_Tests
 
     <Test>
     Public Sub H6_Tasten_starten_ueberspringen_und_loeschen()
-        Dim db = HMI_Datenbank()
-        KSQ(20, 12345, 1210)
-        Panels(21, "10")
-        Dim f = Starten(db)
+        Dim f = HMI_starten(HMI_Datenbank())
         Positiv_laden(f.Cc_comport1, 2, 600, 0)
         Assert.That(Zeigt("t16.txt", "-> 310"))
         Druecken(21, "010", "b2")
@@ -126,9 +120,7 @@ Public Class HMI_Tests
         ' Panel 010 an Kasten 6 = Unit 2, Kanal 2
         Dim db = HMI_Datenbank(5, 2)
         Sql(db, "insert into Programm_positiv (Stromplan, Fertigungsauftrag) values ('PLAN8', 'A8')")
-        KSQ(20, 12345, 1210)
-        Panels(21, "10")
-        Dim f = Starten(db)
+        Dim f = HMI_starten(db)
         f.Prozsseditor2.Unit1.K1.Checked = True
         f.Prozsseditor2.TB_Stromplan.Text = "PLAN8"
         f.Prozsseditor2.TB_Fertigungsauftrag.Text = "A8"
@@ -156,10 +148,7 @@ Public Class HMI_Tests
 
     <Test>
     Public Sub Tasten_in_Schritt_320_starten_und_wiederholen_in_400_brechen_sie_ab()
-        Dim db = HMI_Datenbank()
-        KSQ(20, 12345, 1210)
-        Panels(21, "10")
-        Dim f = Starten(db)
+        Dim f = HMI_starten(HMI_Datenbank())
         Dim cc = f.Cc_comport1
         Positiv_laden(cc, 1, 60, 600)
         Assert.That(Zeigt("t16.txt", "320"))
