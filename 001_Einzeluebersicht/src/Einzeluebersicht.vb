@@ -4,7 +4,12 @@
 ''' </summary>
 Public Class Einzeluebersicht
 
-    Public Kanalzustand = New Label() {Kanalzustand1, Kanalzustand2, Kanalzustand3, Kanalzustand4}
+    Public Kanalzustand
+
+    Public Sub New()
+        InitializeComponent()
+        Kanalzustand = New Label() {Kanalzustand1, Kanalzustand2, Kanalzustand3, Kanalzustand4}
+    End Sub
     ''' <summary>
     ''' The 4 is the upper index, giving five slots, 0 to 4.
     ''' </summary>
