@@ -211,14 +211,17 @@ Partial Public Class Prozsseditor
                 End If
                 Me.ResumeLayout()
                 Dim max_temporaer(2) As Double
-                ' The marker column is as tall as the largest raw value across all 16 entries of
-                ' both arrays.
+                ' The marker column is as tall as the largest value across all 16 entries of
+                ' both arrays, scaled the same way as the plotted curve.
                 max_temporaer(0) = strom_punkte1.Max
                 max_temporaer(1) = strom_punkte2.Max
                 If max_temporaer(0) > max_temporaer(1) Then
                     max_temporaer(2) = max_temporaer(0)
                 Else
                     max_temporaer(2) = max_temporaer(1)
+                End If
+                If RB_negativ.Checked = True And status_prozess_anzeige = 0 Then
+                    max_temporaer(2) = max_temporaer(2) * TB_flaeche_in_dm2_vorgabe.Text * 1000
                 End If
 
                 Chart1.Series(labels(4)).Points.Clear()
@@ -511,12 +514,12 @@ Partial Public Class Prozsseditor
                     Reihenfolgefaktor = Reihenfolgefaktor + zeit_punkte2(4) - zeit_punkte1(3)
                 Next
 
-                Chart1.Series(serien_name_positiv(2)).Points.AddXY(zeit_punkte2(4) + Reihenfolgefaktor + 0.001, 0)
                 ' Taking one L back leaves the offset at (n-1)*L, the time added by the extra
                 ' repetitions, so later stages shift right by exactly that amount. In the example
                 ' that is 20. With 0 repetitions the loop adds no points and the offset drops by
                 ' L.
                 Reihenfolgefaktor = Reihenfolgefaktor - (zeit_punkte2(4) - zeit_punkte1(3))
+                Chart1.Series(serien_name_positiv(2)).Points.AddXY(zeit_punkte2(4) + Reihenfolgefaktor + 0.001, 0)
 
 
                 Chart1.Series(serien_name_positiv(3)).Points.AddXY((zeit_punkte1(5) + Reihenfolgefaktor - 0.001), 0)
@@ -529,8 +532,8 @@ Partial Public Class Prozsseditor
                     Reihenfolgefaktor = Reihenfolgefaktor + zeit_punkte2(6) - zeit_punkte1(5)
                 Next
 
-                Chart1.Series(serien_name_positiv(3)).Points.AddXY(zeit_punkte2(6) + Reihenfolgefaktor + 0.001, 0)
                 Reihenfolgefaktor = Reihenfolgefaktor - (zeit_punkte2(6) - zeit_punkte1(5))
+                Chart1.Series(serien_name_positiv(3)).Points.AddXY(zeit_punkte2(6) + Reihenfolgefaktor + 0.001, 0)
 
 
                 Chart1.Series(serien_name_positiv(4)).Points.AddXY((zeit_punkte1(7) + Reihenfolgefaktor - 0.001), 0)
@@ -543,8 +546,8 @@ Partial Public Class Prozsseditor
                     Reihenfolgefaktor = Reihenfolgefaktor + zeit_punkte2(8) - zeit_punkte1(7)
                 Next
 
-                Chart1.Series(serien_name_positiv(4)).Points.AddXY(zeit_punkte2(8) + Reihenfolgefaktor + 0.001, 0)
                 Reihenfolgefaktor = Reihenfolgefaktor - (zeit_punkte2(8) - zeit_punkte1(7))
+                Chart1.Series(serien_name_positiv(4)).Points.AddXY(zeit_punkte2(8) + Reihenfolgefaktor + 0.001, 0)
 
 
                 Chart1.Series(serien_name_positiv(5)).Points.AddXY((zeit_punkte1(9) + Reihenfolgefaktor - 0.001), 0)
@@ -557,8 +560,8 @@ Partial Public Class Prozsseditor
                     Reihenfolgefaktor = Reihenfolgefaktor + zeit_punkte2(10) - zeit_punkte1(9)
                 Next
 
-                Chart1.Series(serien_name_positiv(5)).Points.AddXY(zeit_punkte2(10) + Reihenfolgefaktor + 0.001, 0)
                 Reihenfolgefaktor = Reihenfolgefaktor - (zeit_punkte2(10) - zeit_punkte1(9))
+                Chart1.Series(serien_name_positiv(5)).Points.AddXY(zeit_punkte2(10) + Reihenfolgefaktor + 0.001, 0)
 
                 ' The last stage has no repetition count, so it is drawn once at the accumulated
                 ' offset.
@@ -585,6 +588,7 @@ Partial Public Class Prozsseditor
                 Return vbEmpty
 
             Catch ex As Exception
+                Me.ResumeLayout()
                 MessageBox.Show(New StackTrace(ex, True).ToString & vbNewLine & "Fehler-Message:" & ex.Message)
 
             End Try
