@@ -90,6 +90,11 @@ Public Class Prozesseditor_Tests
         Warten(200)
         Assert.That(Sql(db, "SELECT KSQproductionart || '|' || Limitierungen || '|' || ""UserControl12.Strom_Start"" FROM Prozesseditor"), [Does].StartWith("3|;2;3;"))
         Assert.That(pe.DataGridView1.Rows(0).Cells("Bezeichnung").Value, [Is].EqualTo("Span1"))
+        pe.NuD_Anzahl_Schritte.Value = 16
+        Schritt(pe.UserControl116, "1", "0005", limit:="7")
+        pe.B_Save.PerformClick()
+        Warten(200)
+        Assert.That(Sql(db, "SELECT Limitierungen FROM Prozesseditor"), [Does].StartWith(";2;3;").And.EndsWith(";7"), "Limit von Schritt 16")
         Modus(pe.RB_negativ)
         Assert.That(pe.DataGridView1.Rows(0).IsNewRow)
     End Sub

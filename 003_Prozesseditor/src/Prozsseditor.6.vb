@@ -81,7 +81,7 @@ Partial Public Class Prozsseditor
                     End Try
                 Next
 
-                For k As Integer = 0 To 12
+                For k As Integer = 0 To 15
                     ' Slot 8 starts as Nothing, so the joined value begins with a separator, for
                     ' example ";25,0;25,0;...".
                     array_db_command(8) &= ";" & kanal_array(k).TB_Strom_maximum.Text
