@@ -23,7 +23,7 @@ Partial Public Class Prozsseditor
             Dim Unitliste() As Unit = New Unit() {Me.Unit1, Me.Unit2, Me.Unit3, Me.Unit4, Me.Unit5, Me.Unit6, Me.Unit7, Me.Unit8, Me.Unit9, Me.Unit10, Me.Unit11, Me.Unit12, Me.Unit13, Me.Unit14, Me.Unit15, Me.Unit16, Me.Unit17, Me.Unit18, Me.Unit19, Me.Unit20, Me.Unit21, Me.Unit22, Me.Unit23, Me.Unit24}
             Dim Usercontrolliste() As UserControl1 = New UserControl1() {Me.UserControl11, Me.UserControl12, Me.UserControl13, Me.UserControl14, Me.UserControl15, Me.UserControl16, Me.UserControl17, Me.UserControl18, Me.UserControl19, Me.UserControl110, Me.UserControl111, Me.UserControl112, Me.UserControl113, Me.UserControl114, Me.UserControl115, Me.UserControl116}
             Try
-                For i = 0 To 32
+                For i = 0 To Unitliste.Length - 1
 
                     Unitliste(i).initialzustand()
                 Next
@@ -154,7 +154,6 @@ Partial Public Class Prozsseditor
                         Me.KSQ_p_NUD_Anzahl_Belegenseiten.Value = 1
                     End Try
 
-                    Me.KSQ_p_NUD_Anzahl_Belegenseiten.Value() = CDec(DataGridView2("Anzahl_Belegenseiten", i).Value)
                     Me.KSQ_P_TB_Vornickel_Stromdichte_nach_Abschluss.Text = DataGridView2("Vornickel_Schutzpotenzial", i).Value.ToString
                     Me.KSQ_P_TB_Vornickel_Autostartverzöreung.Text() = sekunden_zu_stunden(DataGridView2("Vornickel_Autostartverzögerung", i).Value)
                     Dim test = CInt(DataGridView2("Vornickel_Autostartverzögerung", i).Value)
