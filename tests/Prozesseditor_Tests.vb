@@ -25,6 +25,10 @@ Public Class Prozesseditor_Tests
         Dim pe = Editor(Starten(db))
         Dim liste = Function(g As DataGridView) String.Join(",", g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value))
 
+        Antwort = DialogResult.No
+        Modus(pe.RB_negativ)
+        Antwort = DialogResult.Yes
+        Assert.That(pe.RB_positiv.Checked And pe.KSQpositiv_panel.Visible And Not pe.RB_negativ.Checked, "Nein behält die Betriebsart")
         Modus(pe.RB_negativ)
         Assert.That(Meldungen, Has.Some.Contains("-POSITIV- oder -NEGATIV-"))
         Assert.That(pe.Panel_negativ_Prozess.Visible And Not pe.KSQpositiv_panel.Visible)
@@ -174,12 +178,14 @@ Public Class Prozesseditor_Tests
     ' P7
     <Test>
     Public Sub Plan_loeschen_nach_Rueckfrage()
-        Sql(db, "INSERT INTO Prozesseditor (Bezeichnung, Schritte, KSQproductionart) VALUES ('Minus1', '1', '2'), ('Minus2', '1', '2')")
+        Sql(db, "INSERT INTO Prozesseditor (Bezeichnung, Schritte, KSQproductionart) VALUES ('Minus1', '1', '2'), ('Minus2', '1', '2'), ('Minus3', '1', NULL)")
         Dim pe = Editor(Starten(db))
         Modus(pe.RB_negativ)
         pe.DataGridView1.Rows(1).Selected = True
         pe.Button3.PerformClick()
         Assert.That(Meldungen, Has.Some.Contains("Minus2"))
+        pe.DataGridView1.Rows(1).Selected = True
+        pe.Button3.PerformClick()
         Assert.That(Sql(db, "SELECT group_concat(Bezeichnung) FROM Prozesseditor"), [Is].EqualTo("Minus1"))
         Assert.That(pe.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow), [Is].EqualTo(1))
     End Sub

@@ -1,6 +1,8 @@
 Partial Class Prozsseditor
     Inherits System.Windows.Forms.UserControl
 
+    Private letzter_modus_rb As RadioButton
+
     ''' <summary>
     ''' Toggles between editing a recipe and handing it over. It also relabels the 16 step controls
     ''' for the current mode and language, and redraws the chart.
@@ -441,10 +443,14 @@ Partial Class Prozsseditor
                 Case MsgBoxResult.Yes
 
                 Case MsgBoxResult.No
-                    ' Answering No leaves the panels and the recipe list as they were.
+                    ' Answering No checks the previous mode button again (RB_positiv, as the
+                    ' designer sets it, before the first switch) and leaves the panels and the
+                    ' recipe list as they were.
+                    If letzter_modus_rb Is Nothing Then RB_positiv.Checked = True Else letzter_modus_rb.Checked = True
                     Exit Sub
             End Select
         End If
+        letzter_modus_rb = If(RB_positiv.Checked, RB_positiv, If(RB_Spannung.Checked, RB_Spannung, RB_negativ))
 
         Panel_Uebergeben.Visible = False
         Try
@@ -623,7 +629,7 @@ Partial Class Prozsseditor
 
                             ' The production-type condition keeps a negative and a voltage recipe
                             ' of the same name apart.
-                            db_command = "DELETE from Prozesseditor where Bezeichnung = '" & eintrag_sql & "'and  KSQproductionart != '3'"
+                            db_command = "DELETE from Prozesseditor where Bezeichnung = '" & eintrag_sql & "' and (KSQproductionart is NULL or KSQproductionart != '3')"
                             cc_adress = "schreiben"
                             RaiseEvent db_aktion(db_command, cc_adress, EventArgs.Empty)
                             db_command = "Begin;SELECT * FROM `Prozesseditor` where KSQproductionart is  NULL or  KSQproductionart != '3'; End;"
