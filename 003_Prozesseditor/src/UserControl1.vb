@@ -50,7 +50,8 @@ Public Class UserControl1
 
             MessageBox.Show("Feld enthält keine gültige Zeitangabe!" & Chr(13) & "Gültige Fomate:" & Chr(13) & "Stunden, Minuten und Sekundentrenner (: , ;) sind nicht erforderlich." & Chr(13) & "hhh:mm:ss ")
             Dauer.Text = "000:00:00"
-
+            Zeit_to_set_single = 0
+            Return ""
         End If
         If Zeitlaenge = 0 Then Return ""
         Try
@@ -60,6 +61,7 @@ Public Class UserControl1
             Zeit_to_set_single = Zeit_String
         Catch ex As Exception
             MessageBox.Show("Feld enthält keine Zeitangabe!" & Chr(13) & "Gültige Fomate:" & Chr(13) & "Stunden, Minuten und Sekundentrenner (: , ;) sind nicht erforderlich." & Chr(13) & "1h52m30s  =   001:52:30" & Chr(13) & "23 Minuten    =   000h23m23s")
+            Return ""
         End Try
 
         If Zeit_to_set_single < 0 Then
