@@ -140,12 +140,13 @@ Public Class Bootloader
                                 waitdone = 99
                             End If
                             a_counter += 1
+                            Dim a_wert As Integer = Math.Min(a_counter, 1000)
                             Task.Factory.StartNew(Sub()
                                                       Me.ProgressBar1.Visible = True
 
                                                       Me.ProgressBar1.Minimum = 0
                                                       Me.ProgressBar1.Maximum = 1000
-                                                      Me.ProgressBar1.Value = a_counter
+                                                      Me.ProgressBar1.Value = a_wert
                                                       Me.Softwareversion.Text = "Start Update"
                                                   End Sub, CancelToken, TaskCreationOptions.None, Scheduler)
                         End While
@@ -291,14 +292,15 @@ Public Class Bootloader
                                     Exit While
                                 End If
 
+                                Dim zeile_wert As Integer = zeilenzahl_send
                                 Task.Factory.StartNew(Sub()
                                                           Me.ProgressBar1.Visible = True
 
                                                           Me.ProgressBar1.Minimum = 0
                                                           Me.ProgressBar1.Maximum = hex_zeile_anz + 1
-                                                          Me.ProgressBar1.Value = zeilenzahl_send
+                                                          Me.ProgressBar1.Value = zeile_wert
 
-                                                          Me.Softwareversion.Text = zeilenzahl_send.ToString & "/" & hex_zeile_anz.ToString
+                                                          Me.Softwareversion.Text = zeile_wert.ToString & "/" & hex_zeile_anz.ToString
                                                       End Sub, CancelToken, TaskCreationOptions.None, Scheduler)
                                 'Abfrage auf Abbruch Update
                                 If update_abbrechen = 1 Then
@@ -344,7 +346,19 @@ Public Class Bootloader
                                 Me.Softwareversion.Text = error_mld(0)
                             End Sub, CancelToken, TaskCreationOptions.None, Scheduler)
 
-                    End Sub)
+                    End Sub).ContinueWith(
+                    Sub(t)
+                        Try
+                            SerialPort1.Close()
+                        Catch
+
+                        End Try
+                        If t.IsFaulted Then
+                            Dim tex As Exception = t.Exception.GetBaseException()
+                            Me.ProgressBar1.Visible = False
+                            MessageBox.Show(New StackTrace(tex, True).ToString & vbCrLf & "-/-" & tex.Message)
+                        End If
+                    End Sub, CancelToken, TaskContinuationOptions.None, Scheduler)
                 ' Returns without reaching uncl_fehler so the port stays open for the running
                 ' background task.
                 Exit Sub
