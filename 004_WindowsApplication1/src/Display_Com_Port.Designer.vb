@@ -131,7 +131,7 @@ Partial Class Display_Com_Port
         Me.CB_Baudrate.BackColor = System.Drawing.Color.Snow
         Me.CB_Baudrate.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CB_Baudrate.FormattingEnabled = True
-        Me.CB_Baudrate.Items.AddRange(New Object() {"115200", "56700", "38400", "19200"})
+        Me.CB_Baudrate.Items.AddRange(New Object() {"115200", "57600", "38400", "19200"})
         Me.CB_Baudrate.Location = New System.Drawing.Point(155, 32)
         Me.CB_Baudrate.Name = "CB_Baudrate"
         Me.CB_Baudrate.Size = New System.Drawing.Size(65, 21)
