@@ -57,6 +57,7 @@ Public Class HMI_Tests
         d.CB_Comports.SelectedItem = "/dev/ttyUSB21"
         d.B_Scann.PerformClick()
         Assert.That(Warten_auf(Function() d.TB_Messages.Text = "Ende", 60))
+        Assert.That(d.SerialPort1.IsOpen, [Is].False)
         Assert.That(Sql(db, "select ""2"" from comport_config where Element = 'Display_Com_Port1'"), [Is].EqualTo("HMI_Units=;010;011;" & String.Concat(Enumerable.Repeat("XXX;", 22))))
         d.CB_Zuordnung_1_1.Checked = True
         Assert.That(d.CB_Zuordnung_1_1.Text, [Is].EqualTo("K1 = 010"))

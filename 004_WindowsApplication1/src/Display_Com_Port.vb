@@ -588,6 +588,10 @@ Public Class Display_Com_Port
 
 weiter:
 
+        Try
+            SerialPort1.Close()
+        Catch ex As Exception
+        End Try
 
         Me.Invoke(Progressbar_sub1, New Object() {0, 0, 0})
         Me.Invoke(HMI_daten, New Object() {True, False, True, True, "Ende", 0, 1})
@@ -943,6 +947,7 @@ fehler:
                                             ' The handler runs on the UI thread, so its 500 ms
                                             ' pauses block both the UI and this loop.
                                             Me.Invoke(HMI_Interaktion_delegate, New Object() {HMI_returnwert_interaktion, kanaladresse, geraeteadresse, y, Checked_kanaele_Seriennummern(y, 2)})
+                                            Exit For
                                         End If
                                     Next
                                     Select Case HMI_Interaktion(6)
@@ -1017,8 +1022,8 @@ fehler:
                                         Vis_b0 = "vis b0,1"
                                         Vis_b1 = "vis b1,0"
                                         Vis_b2 = "vis b2,0"
-                                        b1_str = "b1.txt" & """" & """"
-                                        b2_str = "b2.txt" & """" & """"
+                                        b1_str = "b1.txt="""""
+                                        b2_str = "b2.txt="""""
                                         t0_str = "t0.txt=""B:"""
                                         Select Case HMI_Restzeit_Sekunden(kanaladresse, geraeteadresse)
                                             Case Is > HMI_val_gruen
@@ -1511,10 +1516,10 @@ datensenden_verlassen:
             Send_str = Send_str.Replace("!", "_")
             Send_str = Send_str.Replace("#", "_")
 
-            Send_str = "!" & Send_str
+            Dim Send_frame As String = "!" & Send_str
             Dim BCC As Byte = 0
             Dim x As Char
-            For Each x In Send_str
+            For Each x In Send_frame
                 If BCC = 0 Then
                     BCC = Convert.ToByte(x)
                 Else
@@ -1532,7 +1537,7 @@ datensenden_verlassen:
 
             Try
                 If B_Start.Enabled = False Then
-                    SerialPort1.Write(Send_str & Chr(BCC) & "#x")
+                    SerialPort1.Write(Send_frame & Chr(BCC) & "#x")
                     ' Gives the panel 30 ms to answer before reading.
                     Thread.Sleep(30)
 
@@ -1561,6 +1566,8 @@ datensenden_verlassen:
                         uebertragungsfehler(4) += 1
                     End If
                 Catch ex As Exception
+                    uebertragungsfehler(4) += 1
+                    trigger_nachricht_2 = 1
                     GoTo Trigger_nachricht_ende
                 End Try
 
@@ -1688,6 +1695,7 @@ ACK_erhalten:
                     GoTo ack_bestaetigt
                 Else
                     uebertragungsfehler(2) += 1
+                    i += 1
                 End If
             Else
                 uebertragungsfehler(3) += 1
