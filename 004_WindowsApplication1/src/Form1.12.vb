@@ -610,13 +610,15 @@ Partial Public Class Form1
 
                                         ' The step code string is converted to Integer implicitly,
                                         ' so "310" becomes 310. A non-numeric code throws and
-                                        ' lands in the Catch below, and the flag stays at 2.
+                                        ' lands in the Catch below, which reports it and resets
+                                        ' the flag to 0.
                                         prozess_anpassen_aktueller_Prozessstep = Step_aktuell(kanaladresse + 5, geräteadresse)
                                         ' Exit For leaves only the channel loop. The device loop
                                         ' still goes on with the next device.
                                         Exit For
                                     Catch ex As Exception
-
+                                        PE(ger_nummer_10).anpassenbutton_ausgeloest(kanal_nummer_10) = 0
+                                        System.Windows.Forms.MessageBox.Show(ex.Message, labels(33), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                     End Try
                                 Case MsgBoxResult.No
                                     ' Declining resets the flag to 0, so the channel can be
