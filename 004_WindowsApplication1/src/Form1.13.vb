@@ -738,6 +738,24 @@ Partial Public Class Form1
 
             Dim Terminals() As Display_Com_Port = {Display_Com_Port1, Display_Com_Port2, Display_Com_Port3, Display_Com_Port4}
 
+            Bootloader1.Softwareversion_text(0) = "Update stopped"
+            Bootloader1.Messagebox_text(0) = "Update was cancelled by the user. The device is not ready for operation. Please carry out the update again."
+            Bootloader1.Softwareversion_text(1) = "Abort - no connection"
+            Bootloader1.Messagebox_text(1) = "Update could not be started. Please connect the power source to theComport that is to be updated. Start a new update attempt."
+            Bootloader1.Softwareversion_text(2) = "Abort in start sequence"
+            Bootloader1.Messagebox_text(2) = "Update could not be started. Please connect the power source to theComport that is to be updated. Start a new update attempt."
+            Bootloader1.Softwareversion_text(3) = "Abort during update"
+            Bootloader1.Messagebox_text(3) = "Update could not be completed. Please connect the power source to theComport that is to be updated. Start a new update attempt."
+            Bootloader1.Softwareversion_text(4) = "Start update"
+            Bootloader1.Messagebox_text(4) = "!! UPDATE process sequence !!" & vbCrLf & vbCrLf _
+                                   & "1 - Connect power source to COM port cable." & vbCrLf & vbCrLf _
+                                   & "2 - POWER OFF the power source " & vbCrLf & vbCrLf _
+                                   & "3 - Start the update sequence " & vbCrLf & vbCrLf _
+                                   & "4 - SWITCH ON the power source "
+
+            Bootloader1.Softwareversion_text(10) = "Update successfully completed"
+            Bootloader1.Messagebox_text(10) = "Update successfully completed this window can be closed."
+
             ' The 24 rectifier ports get the English update and status texts, using the same
             ' indices as in the German block.
             For i = 0 To 23
@@ -749,7 +767,7 @@ Partial Public Class Form1
                 Ports(i).Messagebox_text(2) = "Update could not be started. Please connect the power source to theComport that is to be updated. Start a new update attempt."
                 Ports(i).Softwareversion_text(3) = "Update stopped"
                 Ports(i).Messagebox_text(3) = "Update could not be completed. Please connect the power source to theComport that is to be updated. Start a new update attempt."
-                Ports(i).Softwareversion_text(4) = "Gerät Ausschalten und Anschalten"
+                Ports(i).Softwareversion_text(4) = "Switch device off and on"
                 Ports(i).Messagebox_text(4) = "!! CURRENT UPDATE process !!!" & vbCrLf & vbCrLf _
                                               & "1 - Connect power source to COM port cable." & vbCrLf & vbCrLf _
                                               & "2 - POWER OFF the power source " & vbCrLf & vbCrLf _
@@ -882,8 +900,8 @@ Partial Public Class Form1
             Prozsseditor2.labels(30) = messageboxtext(38)
             Prozsseditor2.labels(31) = "V Start"
             Prozsseditor2.labels(32) = "V End"
-            Prozsseditor2.labels(33) = "Spannungslimit"
-            Prozsseditor2.labels(34) = "Stromlimit"
+            Prozsseditor2.labels(33) = "Voltage limit"
+            Prozsseditor2.labels(34) = "Current limit"
             Prozsseditor2.labels(35) = "Voltage"
             Prozsseditor2.labels(36) = "There are multiple production orders in the database. Please select the desired production order manually."
 
