@@ -93,7 +93,7 @@ Partial Public Class Form1
             gesamtsekunden = Converter
         Catch ex As Exception
             Task.Factory.StartNew(Sub() MessageBox.Show("1" & Labels(27)), System.Threading.Tasks.Task.Factory.CancellationToken, TaskCreationOptions.None, System.Threading.Tasks.TaskScheduler.FromCurrentSynchronizationContext)
-            MessageBox.Show("1" & Labels(27))
+            Exit Sub
         End Try
 
         ' A leading "-" still counts toward the seven characters. "-001000" converts to a negative
@@ -107,7 +107,7 @@ Partial Public Class Form1
             Task.Factory.StartNew(Sub() MessageBox.Show("3" & Labels(27)), System.Threading.Tasks.Task.Factory.CancellationToken, TaskCreationOptions.None, System.Threading.Tasks.TaskScheduler.FromCurrentSynchronizationContext)
             Exit Sub
         End If
-        ' Any exception in this block is discarded. Assignments made before the failing statement
+        ' Any exception in this block is reported. Assignments made before the failing statement
         ' keep their new values.
         Try
             h = textval.Substring(0, 3)
@@ -172,7 +172,7 @@ Partial Public Class Form1
                     db_aktion(db_command_str, "CC_comport_update", EventArgs.Empty)
             End Select
         Catch ex As Exception
-
+            MessageBox.Show(New Diagnostics.StackTrace(ex, True).ToString & vbNewLine & "-/-" & ex.Message)
         End Try
     End Sub
 #End Region
@@ -290,8 +290,8 @@ Partial Public Class Form1
 
 #Region "PRE Daten laden"
     Private Sub PRE_Daten_laden() Handles PRE_L_PRE_POSITION.Click
+        Dim read As SQLiteDataReader = Nothing
         Try
-            Dim read As SQLiteDataReader
             Dim f As Integer = 1
             con.ConnectionString = datenbanklink
             cmd.Connection = con
@@ -334,7 +334,7 @@ Partial Public Class Form1
             read.Close()
             con.Close()
         Catch ex As Exception
-            reader.Close()
+            If read IsNot Nothing Then read.Close()
             con.Close()
             MessageBox.Show(New Diagnostics.StackTrace(ex, True).ToString & vbNewLine & "-/-" & ex.Message)
         End Try
