@@ -62,6 +62,7 @@ Partial Public Class Form1
             Return Nothing
 
         Catch ex As Exception
+            If Unit <> 99 Then Timer1.Enabled = True
             MessageBox.Show(New StackTrace(ex, True).ToString() & vbCrLf & "-/-" & (ex.Message))
         End Try
     End Function
@@ -89,11 +90,14 @@ Partial Public Class Form1
                 Dim daten1() As String = Replace(ComPort_Array(u).daten, vbNewLine, "").Split("&")
 
                 Dim max As Integer = daten1.Length - 1
-                ' Only as many columns as this reply has are written, so higher columns keep
-                ' values from earlier, longer replies.
+                ' The columns of this reply are written, and higher columns are cleared so no
+                ' values from earlier, longer replies remain.
                 For r As Integer = 0 To max
                     daten_splitt(u, r) = daten1(r)
 
+                Next
+                For r As Integer = max + 1 To daten_splitt.GetUpperBound(1)
+                    daten_splitt(u, r) = Nothing
                 Next
 
             Next
