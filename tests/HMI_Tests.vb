@@ -83,6 +83,8 @@ Public Class HMI_Tests
         Dim f = HMI_starten(HMI_Datenbank())
         Positiv_laden(f.Cc_comport1, 2, 600, 0)
         Assert.That(Zeigt("t12.txt", "PLAN7"), "Plan")
+        ' die Sprungerkennung hält den ersten Wert nach dem Sprung von 0 V einen Zyklus zurück
+        Assert.That(Zeigt("t14.txt", (1.7F).ToString & "V"), "Spannung")
         Dim a = Anzeige(21, "010")
         Assert.That({a("t11.txt"), a("t13.txt"), a("t14.txt"), a("t16.txt"), a("t15.txt"), a("u3.txt"), a("page0.bco")},
                     [Is].EqualTo({"A7", "200mA", (1.7F).ToString & "V", "-> 310", "000:20:00", "K: 1", "YELLOW"}))

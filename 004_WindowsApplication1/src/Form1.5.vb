@@ -306,14 +306,14 @@ Partial Public Class Form1
                         ' sample. When both are out of band, as in 100, 100, 200 (count 2), the
                         ' newest reading is taken as a spike and replaced by the middle sample.
                         If counter_anz_Spannungssprung(b, 2) > 1 Then
-                            Spannung_set(b, i) = Letzterwertspannung(b)
+                            Spannung_set(b + 1, i) = Letzterwertspannung(b)
                         End If
                     Next
 
                 Catch ex As Exception
 
                     For F_zaehler = 1 To 4
-                        zeit_set(F_zaehler, i) = 999
+                        Spannung_set(F_zaehler, i) = 999
                     Next
                 End Try
                 'AH-Menge
@@ -619,7 +619,7 @@ Partial Public Class Form1
                             AH_zaehler(F_zaehler, i) = 0
                             Prozessname(F_zaehler, i) = ""
                             Auftragsnummer(F_zaehler, i) = ""
-                            status_step_pogramm(F_zaehler, i) = 0
+                            status_step_pogramm(F_zaehler - 1, i) = 0
                         Next
                     End If
                 Catch ex As Exception
