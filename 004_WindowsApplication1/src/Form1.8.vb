@@ -78,7 +78,6 @@ Partial Public Class Form1
         Settings.SuspendLayout()
         Com_Verbindungen.SuspendLayout()
         Display_Verbindungen.SuspendLayout()
-        Raltedor_PRE_Table.SuspendLayout()
         Verbindungen_Panel.SuspendLayout()
 
         Status.Hide()
@@ -132,7 +131,7 @@ Partial Public Class Form1
                         Display_Verbindungen.Show()
                 End Select
             Case "TSI_Settings"
-                Settings.SuspendLayout()
+                Settings.ResumeLayout()
                 Settings.Show()
                 TSI_Settings.BackColor = SystemColors.ActiveCaption
             Case "TSI_Raltedor_PRE"
@@ -153,7 +152,6 @@ Partial Public Class Form1
         Settings.SuspendLayout()
         Com_Verbindungen.SuspendLayout()
         Display_Verbindungen.SuspendLayout()
-        Raltedor_PRE_Table.SuspendLayout()
         Verbindungen_Panel.SuspendLayout()
 
         Status.Hide()
