@@ -504,9 +504,9 @@ Partial Public Class Form1
             Dim Strom_queue_zeitraum() As Object = {Strom_queue_0(Q_Unit), Strom_queue_1(Q_Unit), Strom_queue_2(Q_Unit), Strom_queue_3(Q_Unit), Strom_queue_4(Q_Unit), Strom_queue_5(Q_Unit), Strom_queue_6(Q_Unit)}
             Dim Max_array_Size_welches_array() As Object = Strom_queue_zeitraum(zeitraum_diagramm).ToArray
             Dim Strom_datum_arr(13) As Integer
-            ' The loop ends at Length - 2, so the last record in the queue is not drawn. A queue
-            ' with fewer than two records draws nothing.
-            For Index2 = 0 To Max_array_Size_welches_array.Length - 2
+            ' The loop runs over every record in the queue, the newest included. An empty queue
+            ' draws nothing.
+            For Index2 = 0 To Max_array_Size_welches_array.Length - 1
 
                 ' Each queue element has to be an integer array with at least 14 slots, because
                 ' slots up to 13 are read below.
@@ -552,6 +552,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MessageBox.Show((New System.Diagnostics.StackTrace(ex, True)).ToString() & vbCrLf & "-/-" & ex.Message)
+            Me.ResumeLayout()
         End Try
         Diagramme11.Chart1.BackColor = Color.Snow
         Diagramme11.Chart2.BackColor = Color.Snow
