@@ -333,7 +333,7 @@ Partial Class Imort_export
         'SaveFileDialog1
         '
         Me.SaveFileDialog1.FileName = "export.csv"
-        Me.SaveFileDialog1.Filter = "CVS-Dateien | (.csv)"
+        Me.SaveFileDialog1.Filter = "CVS-Dateien (*.csv)|*.csv"
         Me.SaveFileDialog1.Title = "Export-Datei"
         '
         'OpenFileDialog1
