@@ -1,5 +1,5 @@
 ''' <summary>
-''' HMI-Panels an Display_Com_Port1 (Aufträge H1-H8 und ihre Regeln): Panel-Attrappe an
+''' HMI-Panels an Display_Com_Port1: Panel-Attrappe an
 ''' /dev/ttyUSB21 (Panel 010, 011), KSQ-Attrappe an /dev/ttyUSB20, beide aus dem Test gestartet.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
@@ -15,7 +15,7 @@ Public Class HMI_Tests
     End Function
 
     <Test>
-    Public Sub H1_Refresh_listet_die_Leitungen()
+    Public Sub Refresh_listet_die_Leitungen()
         Dim f = Starten()
         Panels(21, "10")
         HMI_Bildschirm(f)
@@ -24,7 +24,7 @@ Public Class HMI_Tests
     End Sub
 
     <Test>
-    Public Sub H2_Start_Stopp_gespeichert_und_nach_Neustart_wiederhergestellt()
+    Public Sub Start_Stopp_gespeichert_und_nach_Neustart_wiederhergestellt()
         Dim db = Neue_Datenbank()
         Panels(21, "10")
         Dim f = Starten(db)
@@ -47,7 +47,7 @@ Public Class HMI_Tests
     End Sub
 
     <Test>
-    Public Sub H3_Scan_findet_die_Panels_und_speichert_sie()
+    Public Sub Scan_findet_die_Panels_und_speichert_sie()
         Dim db = Neue_Datenbank()
         Panels(21, "10 11")
         Dim f = Starten(db)
@@ -64,7 +64,7 @@ Public Class HMI_Tests
     End Sub
 
     <Test>
-    Public Sub H4_Zuordnung_gespeichert_und_nach_Neustart_wiederhergestellt()
+    Public Sub Zuordnung_gespeichert_und_nach_Neustart_wiederhergestellt()
         Dim db = Neue_Datenbank()
         Sql(db, "update comport_config set ""2"" = 'HMI_Units=;010;011;" & String.Concat(Enumerable.Repeat("XXX;", 22)) & "' where Element = 'Display_Com_Port1'")
         Dim f = Starten(db)
@@ -79,7 +79,7 @@ Public Class HMI_Tests
     End Sub
 
     <Test>
-    Public Sub H5_Panel_zeigt_die_Daten_seines_Kanals()
+    Public Sub Panel_zeigt_die_Daten_seines_Kanals()
         Dim f = HMI_starten(HMI_Datenbank())
         Positiv_laden(f.Cc_comport1, 2, 600, 0)
         Assert.That(Zeigt("t12.txt", "PLAN7"), "Plan")
@@ -94,7 +94,7 @@ Public Class HMI_Tests
     End Sub
 
     <Test>
-    Public Sub H6_Tasten_starten_ueberspringen_und_loeschen()
+    Public Sub Tasten_starten_ueberspringen_und_loeschen()
         Dim f = HMI_starten(HMI_Datenbank())
         Positiv_laden(f.Cc_comport1, 2, 600, 0)
         Assert.That(Zeigt("t16.txt", "-> 310"))
@@ -108,7 +108,7 @@ Public Class HMI_Tests
     End Sub
 
     <Test>
-    Public Sub H7_Laden_oeffnet_den_Editor_mit_Barcodefeld()
+    Public Sub Laden_oeffnet_den_Editor_mit_Barcodefeld()
         Dim db = HMI_Datenbank()
         Panels(21, "10")
         Dim f = Starten(db)
@@ -119,7 +119,7 @@ Public Class HMI_Tests
     End Sub
 
     <Test>
-    Public Sub H8_Senden_vom_Panel_fuer_genau_diesen_Kanal_endet_ohne_Lizenz()
+    Public Sub Senden_vom_Panel_fuer_genau_diesen_Kanal_endet_ohne_Lizenz()
         ' Panel 010 an Kasten 6 = Unit 2, Kanal 2
         Dim db = HMI_Datenbank(5, 2)
         Sql(db, "insert into Programm_positiv (Stromplan, Fertigungsauftrag) values ('PLAN8', 'A8')")

@@ -17,7 +17,6 @@ Public Class Prozesseditor_Tests
         Stoppen()
     End Sub
 
-    ' P1
     <Test>
     Public Sub Modus_zeigt_Panel_und_Plaene_dieses_Modus()
         Sql(db, "INSERT INTO Prozesseditor (Bezeichnung, Schritte, KSQproductionart) VALUES ('Minus1', '1', '2'), ('Spannung1', '1', '3')")
@@ -42,7 +41,6 @@ Public Class Prozesseditor_Tests
         Assert.That(pe.DataGridView2.Rows(0).Cells("Stromplan").Value, [Is].EqualTo("Plus1"))
     End Sub
 
-    ' P2
     <Test>
     Public Sub Uebergabeansicht_zeigt_die_Units()
         Dim pe = Editor(Starten(db))
@@ -59,7 +57,7 @@ Public Class Prozesseditor_Tests
         Assert.That(pe.Panel_negativ_Prozess.Visible And Not pe.Panel_Uebergeben.Visible)
     End Sub
 
-    ' P3/P5 Minusplan
+    ' Minusplan
     <Test>
     Public Sub Minusplan_speichern_und_aendern()
         Dim pe = Editor(Starten(db))
@@ -81,7 +79,7 @@ Public Class Prozesseditor_Tests
         Assert.That(Sql(db, "SELECT count(*) || '|' || max(""UserControl11.Strom_Start"") FROM Prozesseditor"), [Is].EqualTo("1|2"))
     End Sub
 
-    ' P3/P5 Spannungsplan: je Schritt ein Stromlimit
+    ' Spannungsplan: je Schritt ein Stromlimit
     <Test>
     Public Sub Spannungsplan_speichert_Stromlimit_je_Schritt()
         Dim pe = Editor(Starten(db))
@@ -103,7 +101,7 @@ Public Class Prozesseditor_Tests
         Assert.That(pe.DataGridView1.Rows(0).IsNewRow)
     End Sub
 
-    ' P4/P5 Positivplan / Fertigungsauftrag
+    ' Positivplan / Fertigungsauftrag
     <Test>
     Public Sub Positivplan_speichern_und_aendern()
         Dim pe = Editor(Starten(db))
@@ -148,7 +146,6 @@ Public Class Prozesseditor_Tests
         Assert.That(Sql(db, "SELECT count(*) FROM Programm_positiv"), [Is].EqualTo(1))
     End Sub
 
-    ' P6 und P11
     <Test>
     Public Sub Plan_laden_bringt_alle_Felder_und_das_Diagramm()
         Dim pe = Editor(Starten(db))
@@ -175,7 +172,6 @@ Public Class Prozesseditor_Tests
         Assert.That(kurve.Select(Function(p) p.XValue).Max, [Is].EqualTo(30))
     End Sub
 
-    ' P7
     <Test>
     Public Sub Plan_loeschen_nach_Rueckfrage()
         Sql(db, "INSERT INTO Prozesseditor (Bezeichnung, Schritte, KSQproductionart) VALUES ('Minus1', '1', '2'), ('Minus2', '1', '2'), ('Minus3', '1', NULL)")
@@ -190,7 +186,7 @@ Public Class Prozesseditor_Tests
         Assert.That(pe.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow), [Is].EqualTo(1))
     End Sub
 
-    ' P8: "FA Suchen" lädt genau einen Treffer; keiner oder mehrere werden gemeldet
+    ' "FA Suchen" lädt genau einen Treffer; keiner oder mehrere werden gemeldet
     <Test>
     Public Sub Auftrag_suchen_laedt_nur_einen_eindeutigen_Treffer()
         Dim pe = Editor(Starten(db))
@@ -214,7 +210,6 @@ Public Class Prozesseditor_Tests
         Assert.That(pe.B_senden.Enabled, [Is].False)
     End Sub
 
-    ' P9
     <Test>
     Public Sub Filter_Manuell_Importiert_Angepasst()
         Sql(db, "INSERT INTO Programm_positiv (Stromplan, Importiert) VALUES ('Manuell1', NULL), ('Import1', '1'), ('Angepasst1', '2')")
@@ -230,7 +225,7 @@ Public Class Prozesseditor_Tests
         Assert.That(liste(), [Is].EqualTo("Import1,Angepasst1"))
     End Sub
 
-    ' P10: Startzeitvorwahl und Fläche erreichen Diagramm und Übergabe
+    ' Startzeitvorwahl und Fläche erreichen Diagramm und Übergabe
     <Test>
     Public Sub Startzeit_und_Flaeche_erreichen_Diagramm_und_Uebergabe()
         Dim f = Starten(db)
@@ -252,7 +247,7 @@ Public Class Prozesseditor_Tests
         Assert.That(f.Cc_comport1.flaeche(0), [Is].EqualTo(2000))
     End Sub
 
-    ' P12: ohne Einheit eine Meldung; sonst Plan gespeichert, Grenzen geprüft, Werte mit der
+    ' ohne Einheit eine Meldung; sonst Plan gespeichert, Grenzen geprüft, Werte mit der
     ' Fläche an cc_comport, ohne Lizenz "Keine gültige Lizenz". Hinter der Lizenz sendet der
     ' Test selbst und die Einheit meldet das Programm.
     <Test>
@@ -350,7 +345,7 @@ Public Class Prozesseditor_Tests
         Assert.That(f.Cc_comport1.daten_uebertragen(0), [Is].EqualTo(0))
     End Sub
 
-    ' P16: "Anpassen" an einer Unit mit laufendem Positivprogramm öffnet den Auftrag im Editor;
+    ' "Anpassen" an einer Unit mit laufendem Positivprogramm öffnet den Auftrag im Editor;
     ' Übertragen speichert ihn als neuen, angepassten Plan. Das Programm lädt der Test hinter der
     ' Lizenz selbst in die Einheit (Form1 hat die Werte mal Fläche an cc_comport gegeben).
     <Test>
@@ -388,7 +383,6 @@ Public Class Prozesseditor_Tests
         Assert.That(Sql(db, "SELECT count(*) || '|' || max(Einbetten_Stromdichte) FROM Programm_positiv WHERE Stromplan LIKE 'Pos1 %' AND Importiert = '2'"), [Is].EqualTo("1|0,6"))
     End Sub
 
-    ' S4
     <Test>
     Public Sub Programm_Fertigungsauftrag_schaltet_die_Uebersicht_um()
         Dim f = Starten(db)
