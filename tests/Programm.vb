@@ -21,7 +21,7 @@ Public Module Programm
         Dim pfad As String = IO.Path.Combine(IO.Path.GetTempPath(), "ksq_test_" & Guid.NewGuid().ToString("N") & ".sqlite")
         Using con As New SQLiteConnection("Data Source=" & pfad)
             con.Open()
-            Using cmd As New SQLiteCommand(IO.File.ReadAllText(IO.Path.Combine(Quellordner, "004_WindowsApplication1", "src", "raltedor_DB.sql")), con)
+            Using cmd As New SQLiteCommand(IO.File.ReadAllText(IO.Path.Combine(Quellordner, "WindowsApplication1", "raltedor_DB.sql")), con)
                 cmd.ExecuteNonQuery()
             End Using
         End Using

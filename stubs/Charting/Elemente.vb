@@ -1,7 +1,7 @@
 ' Ersatz für System.Windows.Forms.DataVisualization.Charting (MS Chart) unter Mono, dessen Kopie
 ' im GAC nur NotImplementedException wirft. Hier die Datenhaltung: Bereiche, Achsen, Streifen,
-' Serien mit ihren Punkten, Legenden und Titel, nur mit den Mitgliedern, die 002_Diagramme1,
-' 003_Prozesseditor und 004_WindowsApplication1 aufrufen. Gezeichnet wird in Chart.vb.
+' Serien mit ihren Punkten, Legenden und Titel, nur mit den Mitgliedern, die Diagramme1,
+' Prozesseditor und WindowsApplication1 aufrufen. Gezeichnet wird in Chart.vb.
 
 Public Enum SeriesChartType
     Column

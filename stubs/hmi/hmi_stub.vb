@@ -1,5 +1,5 @@
 ' Stand-in for the HMI operator panels (touch displays) on one serial line, the devices behind a
-' Display_Com_Port (004_WindowsApplication1/src/Display_Com_Port.vb). Each panel has its own
+' Display_Com_Port (WindowsApplication1/Display_Com_Port.vb). Each panel has its own
 ' address 10..50; all share the line, a telegram names one address and only that panel answers.
 ' A panel shows what it was last sent and reports the button a person pressed.
 '
