@@ -157,7 +157,7 @@ CREATE TABLE Programm_positiv (
   Auftragsstatus TEXT
 );
 
--- Log0..Log23: one per unit (Form1.8.vb INSERT); Zeitstempel must have INTEGER (numeric) affinity
+-- Log0..Log23: one per unit (Form1.Log_und_Menue.vb INSERT); Zeitstempel must have INTEGER (numeric) affinity
 -- because queries compare it with quoted literals ('1700000000').
 CREATE TABLE Log0 (Strom1 INTEGER, Strom2 INTEGER, Strom3 INTEGER, Strom4 INTEGER, Spannung1 TEXT, Spannung2 TEXT, Spannung3 TEXT, Spannung4 TEXT, Seriennummer INTEGER, Typnummer INTEGER, Unit INTEGER, Zeitstempel INTEGER, Zeit TEXT, Flaeche1 TEXT, Flaeche2 TEXT, Flaeche3 TEXT, Flaeche4 TEXT, Auftrag1 TEXT, Auftrag2 TEXT, Auftrag3 TEXT, Auftrag4 TEXT, Programm1 TEXT, Programm2 TEXT, Programm3 TEXT, Programm4 TEXT, Bezeichnung TEXT, nn TEXT, nn11 TEXT, nn21 TEXT, nn31 TEXT, Field40 TEXT, nn12 TEXT, nn22 TEXT, nn32 TEXT, nn42 TEXT);
 CREATE TABLE Log1 (Strom1 INTEGER, Strom2 INTEGER, Strom3 INTEGER, Strom4 INTEGER, Spannung1 TEXT, Spannung2 TEXT, Spannung3 TEXT, Spannung4 TEXT, Seriennummer INTEGER, Typnummer INTEGER, Unit INTEGER, Zeitstempel INTEGER, Zeit TEXT, Flaeche1 TEXT, Flaeche2 TEXT, Flaeche3 TEXT, Flaeche4 TEXT, Auftrag1 TEXT, Auftrag2 TEXT, Auftrag3 TEXT, Auftrag4 TEXT, Programm1 TEXT, Programm2 TEXT, Programm3 TEXT, Programm4 TEXT, Bezeichnung TEXT, nn TEXT, nn11 TEXT, nn21 TEXT, nn31 TEXT, Field40 TEXT, nn12 TEXT, nn22 TEXT, nn32 TEXT, nn42 TEXT);
@@ -184,7 +184,7 @@ CREATE TABLE Log21 (Strom1 INTEGER, Strom2 INTEGER, Strom3 INTEGER, Strom4 INTEG
 CREATE TABLE Log22 (Strom1 INTEGER, Strom2 INTEGER, Strom3 INTEGER, Strom4 INTEGER, Spannung1 TEXT, Spannung2 TEXT, Spannung3 TEXT, Spannung4 TEXT, Seriennummer INTEGER, Typnummer INTEGER, Unit INTEGER, Zeitstempel INTEGER, Zeit TEXT, Flaeche1 TEXT, Flaeche2 TEXT, Flaeche3 TEXT, Flaeche4 TEXT, Auftrag1 TEXT, Auftrag2 TEXT, Auftrag3 TEXT, Auftrag4 TEXT, Programm1 TEXT, Programm2 TEXT, Programm3 TEXT, Programm4 TEXT, Bezeichnung TEXT, nn TEXT, nn11 TEXT, nn21 TEXT, nn31 TEXT, Field40 TEXT, nn12 TEXT, nn22 TEXT, nn32 TEXT, nn42 TEXT);
 CREATE TABLE Log23 (Strom1 INTEGER, Strom2 INTEGER, Strom3 INTEGER, Strom4 INTEGER, Spannung1 TEXT, Spannung2 TEXT, Spannung3 TEXT, Spannung4 TEXT, Seriennummer INTEGER, Typnummer INTEGER, Unit INTEGER, Zeitstempel INTEGER, Zeit TEXT, Flaeche1 TEXT, Flaeche2 TEXT, Flaeche3 TEXT, Flaeche4 TEXT, Auftrag1 TEXT, Auftrag2 TEXT, Auftrag3 TEXT, Auftrag4 TEXT, Programm1 TEXT, Programm2 TEXT, Programm3 TEXT, Programm4 TEXT, Bezeichnung TEXT, nn TEXT, nn11 TEXT, nn21 TEXT, nn31 TEXT, Field40 TEXT, nn12 TEXT, nn22 TEXT, nn32 TEXT, nn42 TEXT);
 
--- PRE: bath positions 1..24, only UPDATEd (Form1.14.vb:257) and read with SELECT * (Form1.14.vb:298).
+-- PRE: bath positions 1..24, only UPDATEd (Form1.Funktionen.vb:257) and read with SELECT * (Form1.Funktionen.vb:298).
 CREATE TABLE PRE (
   Badposition INTEGER PRIMARY KEY,
   Prozessname TEXT NOT NULL DEFAULT '',
@@ -213,7 +213,7 @@ CREATE TABLE PRE (
   T6 TEXT NOT NULL DEFAULT ''
 );
 
--- Suchen1: target of INSERT..SELECT DISTINCT in Form1.14.vb:38 (never read back).
+-- Suchen1: target of INSERT..SELECT DISTINCT in Form1.Funktionen.vb:38 (never read back).
 CREATE TABLE Suchen1 ("1" TEXT);
 
 -- ---------- required rows ----------

@@ -11,7 +11,7 @@
 '              check char = XOR over all chars from "!" on; 33 becomes 34, 35 becomes 36.
 '              "!" and "#" never occur inside; data fields follow after "&". Latin-1 bytes.
 '   0          status request. Answer: "!" + 84 fields joined by "&" + check char + "#x"
-'              (no ACK). Field 0 is the address, the rest is what Form1.5.vb parses:
+'              (no ACK). Field 0 is the address, the rest is what Form1.Datenaufbereitung.vb parses:
 '              1 type, 2-5 current mA, 6-9 remaining s, 11-14 voltage 0.1 V, 17-20 Ah,
 '              21 beeper, 22 protective current on, 23 mode (0 manual, 2 PC), 24 temperature C,
 '              25 highest voltage, 26-28 0, 29 serial, 30-33 program name, 34-37 order,
