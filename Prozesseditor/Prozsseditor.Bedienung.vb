@@ -725,10 +725,11 @@ Partial Class Prozsseditor
                 MessageBox.Show(labels(15))
                 Exit Sub
             End If
-            ' The digits are padded to seven characters read as HHHMMSS. One to three digits count
-            ' as hours, four as HHMM, five as HHHMM and six as HHMMSS. For example, "2" becomes
-            ' "0020000" (2 h), "1230" becomes "0123000" (12 h 30 min), and "123015" becomes
-            ' "01230150", whose eighth character is never read.
+            ' The digits are padded to seven characters read as HHHMMSS. One or two digits count
+            ' as hours, three as HMM, four as HHMM, five as HHHMM and six as HHMMSS, as labels(13)
+            ' shows. For example, "2" becomes "0020000" (2 h), "926" becomes "0092600" (9 h 26 min),
+            ' "1230" becomes "0123000" (12 h 30 min), and "123015" becomes "01230150", whose eighth
+            ' character is never read.
             Select Case lenge_array
 
                 Case 1
@@ -736,7 +737,7 @@ Partial Class Prozsseditor
                 Case 2
                     zeichen = "0" & zeichen & "0000"
                 Case 3
-                    zeichen = zeichen & "0000"
+                    zeichen = "00" & zeichen & "00"
                 Case 4
                     zeichen = "0" & zeichen & "00"
                 Case 5

@@ -108,7 +108,7 @@ Partial Public Class Prozsseditor
                     Case 2
                         input = "0" & input & "0000"
                     Case 3
-                        input = input & "0000"
+                        input = "00" & input & "00"
                     Case 4
                         input = "0" & input & "00"
                     Case 5
@@ -191,7 +191,7 @@ Partial Public Class Prozsseditor
                     Case 2
                         input = "0" & input & "0000"
                     Case 3
-                        input = input & "0000"
+                        input = "00" & input & "00"
                     Case 4
                         input = "0" & input & "00"
                     Case 5

@@ -78,12 +78,12 @@ Partial Public Class Prozsseditor
                     Usercontrolliste(j).Strom_Ende.Text = DataGridView1(j + 20, i).Value.ToString
                     Try
                         ' Step j takes element j+1 of the split, so element 0 of the ";"-separated
-                        ' text never reaches a step. If column 71 could not be read, maximums
-                        ' stays Nothing and the empty Catch leaves each step's previous maximum
-                        ' text in place.
+                        ' text never reaches a step. A step without its element, or a column 71
+                        ' that could not be read, gets an empty maximum, so no value of the
+                        ' previously loaded plan stays.
                         Usercontrolliste(j).TB_Strom_maximum.Text = maximums(j + 1)
                     Catch ex As Exception
-
+                        Usercontrolliste(j).TB_Strom_maximum.Text = ""
                     End Try
 
                     Dim n = Now()

@@ -1194,22 +1194,22 @@ Positivprogramm:
                             cc_comports(i).positiv_Fertigungsauftrag1 = positiv_Fertigungsauftrag1
                             cc_comports(i).positiv_Fertigungsauftrag2 = positiv_Fertigungsauftrag2
                             cc_comports(i).positiv_Arbeitsgangnummer = textuebergabe_übertragungsparameter(13)
-                            cc_comports(i).positiv_Materialnummer_1 = textuebergabe_Parameter(4)
-                            cc_comports(i).positiv_Materialnummer_2 = textuebergabe_Parameter(5)
-                            cc_comports(i).positiv_Materialnummer_3 = textuebergabe_Parameter(6)
-                            cc_comports(i).positiv_Materialnummer_4 = textuebergabe_Parameter(7)
-                            cc_comports(i).positiv_Kurztext = textuebergabe_Parameter(8)
-                            cc_comports(i).positiv_Sollarbeitsplatz = textuebergabe_Parameter(9)
-                            cc_comports(i).positiv_Eckstart = textuebergabe_Parameter(10)
-                            cc_comports(i).positiv_Eckende = textuebergabe_Parameter(11)
+                            cc_comports(i).positiv_Materialnummer_1 = textuebergabe_Parameter(3)
+                            cc_comports(i).positiv_Materialnummer_2 = textuebergabe_Parameter(4)
+                            cc_comports(i).positiv_Materialnummer_3 = textuebergabe_Parameter(5)
+                            cc_comports(i).positiv_Materialnummer_4 = textuebergabe_Parameter(6)
+                            cc_comports(i).positiv_Kurztext = textuebergabe_Parameter(7)
+                            cc_comports(i).positiv_Sollarbeitsplatz = textuebergabe_Parameter(8)
+                            cc_comports(i).positiv_Eckstart = textuebergabe_Parameter(9)
+                            cc_comports(i).positiv_Eckende = textuebergabe_Parameter(10)
                             cc_comports(i).positiv_Sollmenge = textuebergabe_übertragungsparameter(0)
                             cc_comports(i).positiv_Istmenge = textuebergabe_übertragungsparameter(1)
                             cc_comports(i).positiv_Ausschussmenge = textuebergabe_übertragungsparameter(2)
                             cc_comports(i).positiv_Belagfläche = textuebergabe_übertragungsparameter(3)
-                            cc_comports(i).positiv_Kunde = textuebergabe_Parameter(12)
-                            cc_comports(i).positiv_Startzeit_ist = textuebergabe_Parameter(13)
-                            cc_comports(i).positiv_Endzeit_ist = textuebergabe_Parameter(14)
-                            cc_comports(i).positiv_Gleichrichter_ID = textuebergabe_Parameter(15)
+                            cc_comports(i).positiv_Kunde = textuebergabe_Parameter(11)
+                            cc_comports(i).positiv_Startzeit_ist = textuebergabe_Parameter(12)
+                            cc_comports(i).positiv_Endzeit_ist = textuebergabe_Parameter(13)
+                            cc_comports(i).positiv_Gleichrichter_ID = textuebergabe_Parameter(14)
                             cc_comports(i).positiv_Einsatzmenge = textuebergabe_übertragungsparameter(15)
                             cc_comports(i).positiv_Personalnummer = textuebergabe_übertragungsparameter(14)
                             cc_comports(i).positiv_Schutzpotenzial_1 = textuebergabe_übertragungsparameter(4)
@@ -1250,9 +1250,10 @@ Positivprogramm:
                             cc_comports(i).daten_uebertragen(n) = 1
 
                             'abdunklen der unit labels
-                            Units(i).B_Label_2.Visible = True
-                            Units(i).B_Label_2.Enabled = False
-                            Units(i).B_Label_2.BackColor = Color.LightCoral
+                            Dim unit_label() As Button = {Units(i).B_Label_1, Units(i).B_Label_2, Units(i).B_Label_3, Units(i).B_Label_4}
+                            unit_label(n).Visible = True
+                            unit_label(n).Enabled = False
+                            unit_label(n).BackColor = Color.LightCoral
 
                         End If
 

@@ -102,6 +102,7 @@ Partial Public Class Form1
                         con.Close()
                         Return myData
                     Catch ex As Exception
+                        con.Close()
                         MessageBox.Show("Code105 " & ex.Message)
                     End Try
 
@@ -144,6 +145,7 @@ Partial Public Class Form1
                             Return PE_Datentabelle_negativ
                         End If
                     Catch ex As Exception
+                        con.Close()
                         MessageBox.Show("Code107 " & ex.Message)
                     End Try
 
@@ -226,7 +228,6 @@ Partial Public Class Form1
                                 auswahl = zeile.Index
                             End If
                         Next
-                        auswahl = 4
                         If Prozsseditor2.CB_Stromplan_manuel.Checked = True Then
                             DB_Command_filtern.Add("`Importiert` IS NULL or `Importiert` =''")
                         End If
@@ -288,6 +289,7 @@ Partial Public Class Form1
                         con.Close()
                         Return ""
                     Catch ex As Exception
+                        con.Close()
                         MessageBox.Show(db_command_str)
                         MessageBox.Show(New StackTrace(ex, True).ToString & vbCrLf & " -/ -" & ex.Message)
                     End Try
@@ -318,13 +320,13 @@ Partial Public Class Form1
 
 
                 Case "Log_auslesen"
+                    Dim myreader As SQLiteDataReader
                     Try
                         PE_Datentabelle_negativ.Clear()
                         con.ConnectionString = datenbanklink
                         cmd.Connection = con
                         con.Open()
                         cmd.CommandText = db_command_str
-                        Dim myreader As SQLiteDataReader
                         myreader = cmd.ExecuteReader()
 
                         While (myreader.Read() = True)
@@ -337,6 +339,8 @@ Partial Public Class Form1
                         Return ""
 
                     Catch ex As Exception
+                        If myreader IsNot Nothing Then myreader.Close()
+                        con.Close()
                         MessageBox.Show("Code109 " & ex.Message)
                         Button4_Click("", EventArgs.Empty)
                     End Try
@@ -387,6 +391,8 @@ Partial Public Class Form1
 
                         Return ""
                     Catch ex As Exception
+                        reader.Close()
+                        con.Close()
                         MessageBox.Show(New StackTrace(ex, True).ToString() & vbCrLf & "-/-" & ex.Message)
 
                     End Try
@@ -460,6 +466,8 @@ Partial Public Class Form1
                         con.Close()
                         Return ""
                     Catch ex As Exception
+                        reader.Close()
+                        con.Close()
                         MessageBox.Show(New StackTrace(ex, True).ToString() & vbCrLf & "-/-" & ex.Message)
 
                     End Try
@@ -701,6 +709,7 @@ Partial Public Class Form1
                         con.Close()
                         Return myData
                     Catch ex As Exception
+                        con.Close()
                         MessageBox.Show(New StackTrace(ex, True).ToString() & vbCrLf & "-/-" & ex.Message)
                     End Try
 
@@ -723,6 +732,8 @@ Partial Public Class Form1
                         con.Close()
                         Return ""
                     Catch ex As Exception
+                        reader.Close()
+                        con.Close()
                         MessageBox.Show(New StackTrace(ex, True).ToString() & vbCrLf & "-/-" & ex.Message)
                     End Try
 

@@ -447,8 +447,12 @@ Partial Public Class Form1
                 Display_Com_Port4.HMI_Daten_untere_Grenze = 18 : Display_Com_Port4.HMI_Daten_obere_Grenze = 23
 
             Catch ex As Exception
-                ' Any failure while filling the outputs shows a message box with the stack trace,
-                ' then processing continues with the channel colours below.
+                ' A failure while filling the outputs shows a message box with the stack trace,
+                ' then processing continues with the channel colours below. The same message is
+                ' shown only once, so a lasting fault does not open a new box on every tick.
+                Static letzte_meldung As String
+                If ex.Message = letzte_meldung Then Exit Try
+                letzte_meldung = ex.Message
                 Dim trace = New System.Diagnostics.StackTrace(ex, True)
                 MessageBox.Show(trace.ToString & vbNewLine & "-/-" & ex.Message)
 

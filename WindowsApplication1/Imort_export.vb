@@ -147,7 +147,7 @@ Public Class Imort_export
                 newestfile = (From f In blubb Order By New FileInfo(f).CreationTime Descending Select f).First()
                 '^Wählt den neuesten Datei-Pfad aus
                 fstream = New FileStream(newestfile, FileMode.Open) 'Öffnet die neuste Datei
-                readpath = New StreamReader(fstream, System.Text.Encoding.UTF7, False)
+                readpath = New StreamReader(fstream, System.Text.Encoding.UTF8, False)
                 h = 0 'h ist die Zeile/Linie in der .csv
                 While readpath.Peek <> -1
                     datawholefile(h) = readpath.ReadLine
@@ -155,11 +155,6 @@ Public Class Imort_export
                     anzahl_datensaetzeR += 1
                 End While
                 readpath.Close()
-                ' Deletion happens after reading and before any check or database write, so a file
-                ' later rejected for its field count is gone as well.
-                If CB_auto_loeschen.Checked = True Then
-                    File.Delete(newestfile) 'Löscht das Files
-                End If
 
             Else
                 Invoke(sub_Importlabels, 1, 0, 1, 5, "Es konnten keine Daten importiert werden! Fehler 1")
@@ -256,6 +251,11 @@ Public Class Imort_export
             ' a flush with no later rows it is "begin;End;".
             Dim daten_block_insert As String = "begin" + transaction_all + ";" + "End;"
             RaiseEvent db_aktion(daten_block_insert, "schreiben", EventArgs.Empty)
+            ' Deletion happens only after the last block is written, so a file rejected for its
+            ' field count stays in the folder.
+            If CB_auto_loeschen.Checked = True Then
+                File.Delete(newestfile) 'Löscht das Files
+            End If
         Catch ex2 As Exception
             MessageBox.Show((New StackTrace(ex2, True)).ToString() + vbCrLf + " -/ -" + ex2.Message)
         End Try

@@ -97,6 +97,15 @@ Public Class Prozesseditor_Tests
         pe.B_Save.PerformClick()
         Warten(200)
         Assert.That(Sql(db, "SELECT Limitierungen FROM Prozesseditor"), [Does].StartWith(";2;3;").And.EndsWith(";7"), "Limit von Schritt 16")
+        Sql(db, "INSERT INTO Prozesseditor (Bezeichnung, Schritte, KSQproductionart) VALUES ('Span2', '1', '3')")
+        Modus(pe.RB_negativ)
+        Modus(pe.RB_Spannung)
+        For Each plan In {"Span1", "Span2"}
+            pe.DataGridView1.ClearSelection()
+            pe.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) plan.Equals(r.Cells("Bezeichnung").Value)).Selected = True
+            pe.B_load.PerformClick()
+        Next
+        Assert.That(pe.UserControl11.TB_Strom_maximum.Text, [Is].Empty, "Span2 hat keine Limits")
         Modus(pe.RB_negativ)
         Assert.That(pe.DataGridView1.Rows(0).IsNewRow)
     End Sub
@@ -110,9 +119,11 @@ Public Class Prozesseditor_Tests
         Assert.That(Sql(db, "SELECT Fertigungsauftrag || '|' || Vornickel_Stromdichte || '|' || Vornickel_Vorgabezeit || '|' || Belegen_Vorgabezeit0 || '|' || Kunde || '|' || Importiert FROM Programm_positiv WHERE Stromplan = 'Pos1'"), [Is].EqualTo("FA1|0,5|3|600|Kunde|"))
         Assert.That(pe.DataGridView2.Rows(0).Cells("Stromplan").Value, [Is].EqualTo("Pos1"))
         pe.KSQ_P_TB_Kunde.Text = "Kunde2"
+        pe.KSQ_P_TB_Einbetten_Zeit_soll.Text = "926"
         pe.B_Save.PerformClick()
         Warten(200)
-        Assert.That(Sql(db, "SELECT count(*) || '|' || max(Kunde) FROM Programm_positiv"), [Is].EqualTo("1|Kunde2"))
+        Assert.That(Sql(db, "SELECT count(*) || '|' || max(Kunde) || '|' || max(Einbetten_Vorgabezeit) FROM Programm_positiv"), [Is].EqualTo("1|Kunde2|33960"))
+        Assert.That(pe.KSQ_P_TB_Einbetten_Zeit_soll.Text, [Is].EqualTo("009:26:00"))
     End Sub
 
     ' Speichern: Name leer oder mit verbotenen Zeichen, Wert keine Zahl, Feld leer
@@ -235,6 +246,8 @@ Public Class Prozesseditor_Tests
         Schritt(pe.UserControl11, "1", "0030")
         pe.B_Save.PerformClick()
         pe.B_Prozess_anlegen_uebergeben.PerformClick()
+        Eingeben(pe.TB_Startzeitvorwahl, "926")
+        Assert.That(pe.TB_Startzeitvorwahl.Text, [Is].EqualTo("009h26m00s"))
         Eingeben(pe.TB_Startzeitvorwahl, "0015")
         Assert.That(pe.TB_Startzeitvorwahl.Text, [Is].EqualTo("000h15m00s"))
         Assert.That(pe.Chart1.Series(pe.labels(4)).Points(0).XValue, [Is].EqualTo(15))
@@ -362,6 +375,7 @@ Public Class Prozesseditor_Tests
         Warten(200)
         Assert.That(Meldungen, Has.Some.StartsWith("Keine gültige Lizenz"))
         Assert.That(c.positiv_Vornickel_Stromdichte & "|" & c.positiv_Belegen_Stromdichte(0) & "|" & c.positiv_Belegen_Seiten, [Is].EqualTo("00000001000|0000002000|1"))
+        Assert.That(c.positiv_Kunde, [Is].EqualTo("Kunde      "))
 
         c.daten_senden_positiv("Prozesseditor")
         Assert.That(Warten_auf(Function() Feld(c, 38) = "4"), c.daten)

@@ -68,12 +68,13 @@ Public Class Weitere_Tests
     <Test>
     Public Sub Import_Link_liest_neueste_CSV_in_die_Programmliste()
         Dim ordner As String = Temp_Ordner()
-        Dim zeile = Function(plan As String) plan & ";FA-" & plan & ";M1;M2;M3;M4;Kurz;AP1;;;10;1,5;Kunde;1;10;0,1;2;000:05:00;0,1;True;0;2;3;3;0;0;000:10:00;000:10:00;000:00:00;000:00:00;1;1;0;0;0,1;0,1;0;0;1;000:02:00;0,1;offen;"
+        Dim zeile = Function(plan As String) plan & ";FA-" & plan & ";M1;M2;M3;M4;Ni+Cu ä;AP1;;;10;1,5;Kunde;1;10;0,1;2;000:05:00;0,1;True;0;2;3;3;0;0;000:10:00;000:10:00;000:00:00;000:00:00;1;1;0;0;0,1;0,1;0;0;1;000:02:00;0,1;offen;"
         IO.File.WriteAllLines(IO.Path.Combine(ordner, "auftraege.csv"), {Kopf, zeile("SP-100"), zeile("SP-200")})
         Dim db = Neue_Datenbank()
         Dim f = Starten(db)
         f.TSI_Settings.PerformClick()
         Datei = IO.Path.Combine(ordner, "auftraege.csv")
+        f.Imort_export1.CB_auto_loeschen.Checked = True
         f.Imort_export1.B_Import_Link.PerformClick()
         Assert.That(Warten_auf(Function() f.Imort_export1.L_datensaetze_importiert.Text.EndsWith("2")), [Is].True)
         f.TSI_Prozess.PerformClick()
@@ -82,6 +83,8 @@ Public Class Weitere_Tests
         Assert.That(liste(), Has.Member("SP-100"))
         Assert.That(Sql(db, "SELECT `2` FROM comport_config WHERE Element = 'Dateilink'"), [Is].EqualTo(ordner))
         Assert.That(Sql(db, "SELECT count(*) FROM Programm_positiv WHERE Importiert = '1' AND Fertigungsauftrag = 'FA-SP-100'"), [Is].EqualTo(1))
+        Assert.That(Sql(db, "SELECT Kurztext FROM Programm_positiv WHERE Stromplan = 'SP-100'"), [Is].EqualTo("Ni+Cu ä"))
+        Assert.That(IO.File.Exists(Datei), [Is].False, "nach dem Import gelöscht")
     End Sub
 
     <Test>
@@ -96,8 +99,10 @@ Public Class Weitere_Tests
         ie.B_Import_Sofort.PerformClick()
         Assert.That(Warten_auf(Function() ie.L_aktualisiert_um.Text.StartsWith(ie.labels(5))), [Is].True)
         IO.File.WriteAllLines(IO.Path.Combine(ordner, "kurz.csv"), {"Stromplan;Fertigungsauftrag", "SP-1;FA-1"})
+        ie.CB_auto_loeschen.Checked = True
         ie.B_Import_Sofort.PerformClick()
         Assert.That(Warten_auf(Function() ie.L_Hinweistext.Text.Contains("43")), [Is].True)
+        Assert.That(IO.File.Exists(IO.Path.Combine(ordner, "kurz.csv")), "abgelehnte Datei bleibt")
         Assert.That(Sql(db, "SELECT count(*) FROM Programm_positiv"), [Is].EqualTo(0))
     End Sub
 
